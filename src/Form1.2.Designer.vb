@@ -1,0 +1,66 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Button40 As System.Windows.Forms.Button
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents VLabel16 As VIBlend.WinForms.Controls.vLabel
+    Friend WithEvents VLabel13 As VIBlend.WinForms.Controls.vLabel
+    Friend WithEvents VLabel12 As VIBlend.WinForms.Controls.vLabel
+    Friend WithEvents VLabel9 As VIBlend.WinForms.Controls.vLabel
+    Friend WithEvents NumericUpDown9 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown13 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown12 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown11 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown10 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown8 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents Button49 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox18 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button50 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents VTrackBar11 As VIBlend.WinForms.Controls.vTrackBar
+    Friend WithEvents VTrackBar12 As VIBlend.WinForms.Controls.vTrackBar
+    Friend WithEvents VTrackBar13 As VIBlend.WinForms.Controls.vTrackBar
+    Friend WithEvents VTrackBar14 As VIBlend.WinForms.Controls.vTrackBar
+    Friend WithEvents VTrackBar15 As VIBlend.WinForms.Controls.vTrackBar
+    Friend WithEvents VTrackBar16 As VIBlend.WinForms.Controls.vTrackBar
+    Friend WithEvents VTrackBar17 As VIBlend.WinForms.Controls.vTrackBar
+    Friend WithEvents VTrackBar18 As VIBlend.WinForms.Controls.vTrackBar
+    Friend WithEvents VTrackBar19 As VIBlend.WinForms.Controls.vTrackBar
+    Friend WithEvents GroupBox21 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button99 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox22 As System.Windows.Forms.GroupBox
+    Protected Friend WithEvents VCheckBox7 As VIBlend.WinForms.Controls.vCheckBox
+    Friend WithEvents Button53 As System.Windows.Forms.Button
+    Friend WithEvents Button54 As System.Windows.Forms.Button
+    Friend WithEvents Button55 As System.Windows.Forms.Button
+    Friend WithEvents Button56 As System.Windows.Forms.Button
+    Friend WithEvents Button57 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Button52 As System.Windows.Forms.Button
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+End Class
