@@ -19,6 +19,13 @@ Partial Public Class Form1
     Public levelofday(40) As Integer '分let级别，8:00到17:30为尖峰期，尖峰期的六、日及国定假日和17:30-22:30为半尖峰，22:30到次日8:00为离峰期。
     Public str_timeofday(40) As String  '转换时间显示
 
+    Public portcomname As String
+    Public enable_tcrit As Integer
+    Public frmver As Double
+    Public ver As Integer
+    Public yr, mh, dy, hr, mt, sd As Integer
+    Public styczen, luty, marzec, kwiecien, maj, czerwiec, lipiec, sierpien, wrzesien, pazdziernik, listopad, grudzien As Integer
+
     Public Sub New()
         InitializeComponent()
     End Sub
