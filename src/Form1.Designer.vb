@@ -13,6 +13,7 @@ Partial Class Form1
         Dim Series73 As System.Windows.Forms.DataVisualization.Charting.Series = New System.Windows.Forms.DataVisualization.Charting.Series()
         Dim Series77 As System.Windows.Forms.DataVisualization.Charting.Series = New System.Windows.Forms.DataVisualization.Charting.Series()
         Dim Series81 As System.Windows.Forms.DataVisualization.Charting.Series = New System.Windows.Forms.DataVisualization.Charting.Series()
+        Dim Series83 As System.Windows.Forms.DataVisualization.Charting.Series = New System.Windows.Forms.DataVisualization.Charting.Series()
         Dim ChartArea16 As System.Windows.Forms.DataVisualization.Charting.ChartArea = New System.Windows.Forms.DataVisualization.Charting.ChartArea()
         Dim Series92 As System.Windows.Forms.DataVisualization.Charting.Series = New System.Windows.Forms.DataVisualization.Charting.Series()
         Dim ChartArea9 As System.Windows.Forms.DataVisualization.Charting.ChartArea = New System.Windows.Forms.DataVisualization.Charting.ChartArea()
@@ -1472,10 +1473,18 @@ Partial Class Form1
         Series81.Name = "T5_4"
         Series81.ShadowColor = System.Drawing.Color.Silver
         Series81.ShadowOffset = 3
+        Series83.BorderWidth = 3
+        Series83.ChartArea = "ChartArea1"
+        Series83.ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Line
+        Series83.Color = System.Drawing.Color.Orange
+        Series83.Name = "UART"
+        Series83.ShadowColor = System.Drawing.Color.Silver
+        Series83.ShadowOffset = 3
         Me.Chart1.Series.Add(Series69)
         Me.Chart1.Series.Add(Series73)
         Me.Chart1.Series.Add(Series77)
         Me.Chart1.Series.Add(Series81)
+        Me.Chart1.Series.Add(Series83)
         '
         'RichTextBox1
         '
