@@ -502,7 +502,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub DateTimePicker12_ValueChanged(sender As System.Object, e As System.EventArgs) Handles DateTimePicker12.ValueChanged
+    Private Sub DateTimePicker12_ValueChanged(sender As System.Object, e As System.EventArgs) Handles DateTimePicker12.ValueChanged, DateTimePicker13.ValueChanged
         ' The second picker is never allowed to fall before the first, so its time stays at or
         ' after DateTimePicker12.
         If DateTimePicker13.Value < DateTimePicker12.Value Then
