@@ -637,4 +637,8 @@ Partial Public Class Form1
         VProgressBar1.Update()
 
     End Sub
+
+    Private Sub Label82_Click(sender As Object, e As EventArgs) Handles Label82.Click
+
+    End Sub
 End Class
