@@ -388,6 +388,18 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub TrackBar1_Scroll(sender As Object, e As EventArgs) Handles TrackBar1.Scroll
+        If TrackBar1.Value > 0 And TrackBar1.Value < 20 Then Label97.Text = "negligible"
+        If TrackBar1.Value >= 20 And TrackBar1.Value < 40 Then Label97.Text = "weak"
+        If TrackBar1.Value >= 40 And TrackBar1.Value < 60 Then Label97.Text = "moderate"
+        If TrackBar1.Value >= 60 And TrackBar1.Value < 80 Then Label97.Text = "strong"
+        If TrackBar1.Value >= 80 And TrackBar1.Value < 100 Then Label97.Text = "overcast"
+    End Sub
+
+    Private Sub TrackBar2_Scroll(sender As Object, e As EventArgs) Handles TrackBar2.Scroll
+        Label98.Text = TrackBar2.Value
+    End Sub
+
     Private Sub Button81_Click(sender As Object, e As EventArgs)
         ' Sending 100 on 1022 matches what Button72 sends for a trackbar value of 0; here it is
         ' paired with 0 on 1024 instead of 1.

@@ -443,7 +443,7 @@ Partial Public Class Form1
     Private Sub Label47_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label47.Click
 
     End Sub
-    Private Sub VCheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub VCheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VCheckBox2.CheckedChanged
         ' ver is set to 1 by Button39_Click when the lamp reports "ABCDEFGH".
         If ver = 1 Then
 
