@@ -14,17 +14,17 @@ Partial Public Class Form1
 
     Friend WithEvents VProgressBar1a As VIBlend.WinForms.Controls.vProgressBar
 
-    Private Sub Button42_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button42_Click(sender As System.Object, e As System.EventArgs) Handles Button74.Click
         Label1.Text = 0
         VTrackBar6.Value = 0
         ' Update repaints each control at once instead of waiting for the message loop.
         Label1.Update()
         VTrackBar6.Update()
-        Label14.Text = 0
+        Label14.Text = "Off"
         VTrackBar4.Value = 0
         Label14.Update()
         VTrackBar4.Update()
-        Label16.Text = 0
+        Label16.Text = "Off"
         VTrackBar9.Value = 0
         Label16.Update()
         VTrackBar9.Update()
@@ -38,12 +38,12 @@ Partial Public Class Form1
         Label23.Update()
         VTrackBar5.Update()
 
-        Label40.Text = 0
+        Label40.Text = "Off"
         VTrackBar7.Value = 0
         Label23.Update()
         VTrackBar5.Update()
 
-        Label43.Text = 0
+        Label43.Text = "Off"
         VTrackBar8.Value = 0
         Label43.Update()
         VTrackBar8.Update()

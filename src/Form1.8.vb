@@ -106,19 +106,19 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button41_Click(sender As Object, e As EventArgs)
+    Private Sub Button41_Click(sender As Object, e As EventArgs) Handles Button73.Click
         Label1.Text = 100
         VTrackBar6.Value = 100
         Label1.Update()
         VTrackBar6.Update()
 
-        Label14.Text = 100
-        VTrackBar4.Value = 100
+        Label14.Text = "On"
+        VTrackBar4.Value = 1
         Label14.Update()
         VTrackBar4.Update()
 
-        Label16.Text = 100
-        VTrackBar9.Value = 100
+        Label16.Text = "On"
+        VTrackBar9.Value = 1
         Label16.Update()
         VTrackBar9.Update()
 
@@ -132,13 +132,13 @@ Partial Public Class Form1
         Label23.Update()
         VTrackBar5.Update()
 
-        Label40.Text = 100
-        VTrackBar7.Value = 100
+        Label40.Text = "On"
+        VTrackBar7.Value = 1
         Label23.Update()
         VTrackBar5.Update()
 
-        Label43.Text = 100
-        VTrackBar8.Value = 100
+        Label43.Text = "On"
+        VTrackBar8.Value = 1
         Label43.Update()
         VTrackBar8.Update()
 
