@@ -48,6 +48,6 @@ Public Class pointcreator
         ' Only the UV slider (VTrackBar5) is sent; the other channels are shown but not sent. Each
         ' field ends with Chr(13), the last included, so a value of 40 goes out as "#2", "902",
         ' "40", each followed by a carriage return.
-        Write("#2" & Chr(13) & 902 & Chr(13) & VTrackBar5.Value & Chr(13))
+        Form1.write("#2" & Chr(13) & 902 & Chr(13) & VTrackBar5.Value & Chr(13))
     End Sub
 End Class
