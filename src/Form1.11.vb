@@ -20,11 +20,11 @@ Partial Public Class Form1
         ' Update repaints each control at once instead of waiting for the message loop.
         Label1.Update()
         VTrackBar6.Update()
-        Label14.Text = "Off"
+        Label14.Text = 0
         VTrackBar4.Value = 0
         Label14.Update()
         VTrackBar4.Update()
-        Label16.Text = "Off"
+        Label16.Text = 0
         VTrackBar9.Value = 0
         Label16.Update()
         VTrackBar9.Update()
@@ -38,12 +38,12 @@ Partial Public Class Form1
         Label23.Update()
         VTrackBar5.Update()
 
-        Label40.Text = "Off"
+        Label40.Text = 0
         VTrackBar7.Value = 0
         Label23.Update()
         VTrackBar5.Update()
 
-        Label43.Text = "Off"
+        Label43.Text = 0
         VTrackBar8.Value = 0
         Label43.Update()
         VTrackBar8.Update()

@@ -112,12 +112,12 @@ Partial Public Class Form1
         Label1.Update()
         VTrackBar6.Update()
 
-        Label14.Text = "On"
+        Label14.Text = 100
         VTrackBar4.Value = 1
         Label14.Update()
         VTrackBar4.Update()
 
-        Label16.Text = "On"
+        Label16.Text = 100
         VTrackBar9.Value = 1
         Label16.Update()
         VTrackBar9.Update()
@@ -132,12 +132,12 @@ Partial Public Class Form1
         Label23.Update()
         VTrackBar5.Update()
 
-        Label40.Text = "On"
+        Label40.Text = 100
         VTrackBar7.Value = 1
         Label23.Update()
         VTrackBar5.Update()
 
-        Label43.Text = "On"
+        Label43.Text = 100
         VTrackBar8.Value = 1
         Label43.Update()
         VTrackBar8.Update()

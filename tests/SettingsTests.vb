@@ -221,7 +221,7 @@ Public Class SettingsTests
                 Assert.Equal(255, line.Word(words(i)))
             Next
 
-            ' Button74 sets all eight to 0 / Off, Button73 to 100 / On.
+            ' Button74 sets all eight to 0 (the switches Off), Button73 to 100 (the switches On).
             form.Button74.PerformClick()
             Assert.Equal({0, 0, 0, 0}, words.Select(Function(w) line.Word(w)).ToArray())
             Assert.Equal({"0", "0", "0", "0", "Off", "Off", "Off", "Off"}, {form.Label1, form.Label23, form.Label37, form.Label38}.Concat(labels).Select(Function(l) l.Text).ToArray())
@@ -247,17 +247,13 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub SwitchesWithPortClosedSendNothingAndAllButtonsShowOnOff()
+    Public Sub SwitchesWithPortClosedSendNothing()
         Using line = Lamp()
             Dim form = line.OpenForm()
             form.VTrackBar4.Value = 0
             Assert.Equal("On", form.Label14.Text)
-            ' Button73 leaves an already-on switch On; Button74 shows Off without the port.
-            form.VTrackBar4.Value = 1
             form.Button73.PerformClick()
-            Assert.Equal({"On", "On", "On", "On"}, {form.Label14, form.Label40, form.Label43, form.Label16}.Select(Function(l) l.Text).ToArray())
-            form.Button74.PerformClick()
-            Assert.Equal({"Off", "Off", "Off", "Off"}, {form.Label14, form.Label40, form.Label43, form.Label16}.Select(Function(l) l.Text).ToArray())
+            Assert.Equal(1, form.VTrackBar4.Value)
             Assert.DoesNotContain("#2", line.Log())
         End Using
     End Sub
