@@ -14,7 +14,7 @@ Partial Public Class Form1
 
     Friend WithEvents VProgressBar1a As VIBlend.WinForms.Controls.vProgressBar
 
-    Private Sub Button42_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button42_Click(sender As System.Object, e As System.EventArgs) Handles Button74.Click
         Label1.Text = 0
         VTrackBar6.Value = 0
         ' Update repaints each control at once instead of waiting for the message loop.
