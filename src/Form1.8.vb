@@ -531,6 +531,43 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub Button75_Click(sender As Object, e As EventArgs) Handles Button75.Click
+        Dim s1 As String
+        Dim out() As String = Split(RichTextBox1.Text, ",")
+        ' Value k of the scenario belongs to address 32 + 2k, so row lp holds values 10 * lp to
+        ' 10 * lp + 9: start, end, then eight channels, as Button6 reads them from the lamp.
+        ListBox3.Items.Clear()
+        For lp = 0 To 39
+            convert_int_time(Val(out(lp * 10)))
+            s1 = Format((lp + 1), "00") & "   " & str_time & "   "
+            convert_int_time(Val(out(lp * 10 + 1)))
+            s1 = s1 & str_time
+            For n = 2 To 9
+                s1 = s1 & "   " & Format(Val(out(lp * 10 + n)), "000")
+            Next
+            ListBox3.Items.Add(s1)
+        Next
+    End Sub
+
+    Private Sub ListBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox3.SelectedIndexChanged
+        Dim s1 As String
+        s1 = ListBox3.SelectedItem.ToString
+        DateTimePicker14.Text = Mid(s1, 6, 5)
+        DateTimePicker15.Text = Mid(s1, 14, 5)
+        NumericUpDown14.Value = Val(Mid(s1, 22, 3))
+        NumericUpDown15.Value = Val(Mid(s1, 28, 3))
+        NumericUpDown16.Value = Val(Mid(s1, 34, 3))
+        NumericUpDown17.Value = Val(Mid(s1, 40, 3))
+        NumericUpDown18.Value = Val(Mid(s1, 46, 3))
+        NumericUpDown19.Value = Val(Mid(s1, 52, 3))
+        NumericUpDown20.Value = Val(Mid(s1, 58, 3))
+        NumericUpDown21.Value = Val(Microsoft.VisualBasic.Right(s1, 4))
+    End Sub
+
+    Private Sub Chart5_Click(sender As Object, e As EventArgs) Handles Chart5.Click
+
+    End Sub
+
     Private Sub NumericUpDown13_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown13.ValueChanged
 
     End Sub
