@@ -28,8 +28,9 @@ Public Class ParTableTests
         Return form
     End Function
 
+    ' The stand-in's initial words; it reads them once, as it starts.
     Private Shared Function StateFile(ParamArray words As String()) As String
-        Dim f As String = Path.GetTempFileName()
+        Dim f As String = Path.Combine(Path.GetTempPath(), "partable-tests.state")
         File.WriteAllLines(f, words)
         Return f
     End Function
