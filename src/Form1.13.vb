@@ -303,7 +303,7 @@ Partial Public Class Form1
         new_counter = 0
         VProgressBar1a.Maximum = 1024
         VProgressBar1a.Minimum = 0
-        For line_counter = 0 To 1024
+        For line_counter = 0 To 1023
             VProgressBar1a.Value = line_counter
             VProgressBar1a.Update()
             currentline = values(line_counter)
