@@ -322,6 +322,18 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub VButton2_Click(sender As Object, e As EventArgs) Handles VButton2.Click
+
+    End Sub
+
+    Private Sub GroupBox35_Enter(sender As Object, e As EventArgs) Handles GroupBox35.Enter
+
+    End Sub
+
+    Private Sub Label103_Click(sender As Object, e As EventArgs) Handles Label103.Click
+
+    End Sub
+
     Private Sub CheckBox18_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox18.CheckedChanged
 
     End Sub
