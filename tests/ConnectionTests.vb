@@ -127,7 +127,32 @@ Public Class ConnectionTests
         End Using
     End Sub
 
-    ' Mono's own trace of what it starts (see the Technical support check below).
+    ' What an action hands to the system's opener (Process.Start). A fake xdg-open first on PATH
+    ' records its argument, so no browser opens. Mono 6.8 never runs it: it looks the address up as
+    ' a program, finds the opener, yet gives up and throws Win32Exception; Mono's own process trace
+    ' then shows the address it was handed.
+    Friend Shared Function Opened(ByVal action As Action) As String
+        Dim bin As String = Path.Combine(Path.GetTempPath(), "fakeopener")
+        Directory.CreateDirectory(bin)
+        File.Delete(bin & "/opened")
+        File.WriteAllText(bin & "/xdg-open", "#!/bin/sh" & vbLf & "echo ""$@"" > " & bin & "/opened" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x " & bin & "/xdg-open").WaitForExit()
+        If Not Environment.GetEnvironmentVariable("PATH").StartsWith(bin) Then Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+        monoLog = New System.Collections.Concurrent.ConcurrentQueue(Of String)
+        mono_trace_set_log_handler(keepCallback, IntPtr.Zero)
+        mono_trace_set_mask_string("io-layer-process")
+        mono_trace_set_level_string("debug")
+        Dim failure = Record.Exception(action)
+        mono_trace_set_level_string("error")
+        mono_trace_set_mask_string("all")
+        If failure Is Nothing Then
+            Wait(Function() File.Exists(bin & "/opened"), 5000)
+            Return File.ReadAllText(bin & "/opened").Trim()
+        End If
+        Assert.IsType(Of Win32Exception)(failure)
+        Return monoLog.Select(Function(s) Text.RegularExpressions.Regex.Match(s, "Couldn't find executable (.*)").Groups(1).Value).First(Function(s) s <> "")
+    End Function
+
     Private Delegate Sub LogCallback(domain As IntPtr, level As IntPtr, message As IntPtr, fatal As Integer, data As IntPtr)
     <DllImport("__Internal")> Private Shared Sub mono_trace_set_log_handler(callback As LogCallback, data As IntPtr)
     End Sub
@@ -135,7 +160,7 @@ Public Class ConnectionTests
     End Sub
     <DllImport("__Internal")> Private Shared Sub mono_trace_set_mask_string(mask As String)
     End Sub
-    Private Shared ReadOnly monoLog As New System.Collections.Concurrent.ConcurrentQueue(Of String)
+    Private Shared monoLog As New System.Collections.Concurrent.ConcurrentQueue(Of String)
     Private Shared ReadOnly keepCallback As LogCallback = Sub(d, l, m, f, u)
                                                               Dim text As String = Marshal.PtrToStringAnsi(m)
                                                               monoLog.Enqueue(text)
@@ -167,27 +192,7 @@ Public Class ConnectionTests
             form.PołożeniePlikuiniToolStripMenuItem.PerformClick()
             Assert.Equal({Path.GetDirectoryName(LampLine.IniPath) & "\MIREREX.ini"}, Dialogs.Seen)
 
-            ' A fake opener first on PATH records what it is given, so no browser opens. Mono 6.8
-            ' first looks the address up as a program, then finds the opener but never runs it and
-            ' throws; its trace shows the address it was handed.
-            Dim bin As String = Path.Combine(Path.GetTempPath(), "fakeopener")
-            Directory.CreateDirectory(bin)
-            File.WriteAllText(Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$@"" > " & bin & "/opened" & vbLf)
-            Diagnostics.Process.Start("chmod", "+x " & bin & "/xdg-open").WaitForExit()
-            Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
-            mono_trace_set_log_handler(keepCallback, IntPtr.Zero)
-            mono_trace_set_mask_string("io-layer-process")
-            mono_trace_set_level_string("debug")
-            Dim failure = Record.Exception(Sub() form.TechnicalSupportToolStripMenuItem.PerformClick())
-            mono_trace_set_level_string("error")
-            mono_trace_set_mask_string("all")
-            Assert.Contains(monoLog, Function(s) s.EndsWith(" http://www.lamp-vendor.example/"))
-            If failure Is Nothing Then
-                Wait(Function() File.Exists(bin & "/opened"), 5000)
-                Assert.Equal("http://www.lamp-vendor.example/", File.ReadAllText(bin & "/opened").Trim())
-            Else
-                Assert.IsType(Of Win32Exception)(failure)
-            End If
+            Assert.Equal("http://www.lamp-vendor.example/", Opened(Sub() form.TechnicalSupportToolStripMenuItem.PerformClick()))
         End Using
     End Sub
 End Class
