@@ -322,6 +322,10 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub VButton2_Click(sender As Object, e As EventArgs) Handles VButton2.Click
+
+    End Sub
+
     Private Sub GroupBox35_Enter(sender As Object, e As EventArgs) Handles GroupBox35.Enter
 
     End Sub

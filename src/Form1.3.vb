@@ -92,7 +92,7 @@ scros:
         firmware.Show()
     End Sub
 
-    Private Sub TechnicalSupportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TechnicalSupportToolStripMenuItem.Click, VButton2.Click
+    Private Sub TechnicalSupportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TechnicalSupportToolStripMenuItem.Click
         Dim proc = New System.Diagnostics.Process
 
         Dim procStartInfo = New System.Diagnostics.ProcessStartInfo
