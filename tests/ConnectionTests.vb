@@ -131,7 +131,7 @@ Public Class ConnectionTests
     ' records its argument, so no browser opens. Mono 6.8 never runs it: it looks the address up as
     ' a program, finds the opener, yet gives up and throws Win32Exception; Mono's own process trace
     ' then shows the address it was handed.
-    Friend Shared Function Opened(ByVal action As Action) As String
+    Private Shared Function Opened(ByVal action As Action) As String
         Dim bin As String = Path.Combine(Path.GetTempPath(), "fakeopener")
         Directory.CreateDirectory(bin)
         File.Delete(bin & "/opened")

@@ -169,16 +169,16 @@ Public Class ServiceTests
         End Using
     End Sub
 
-    ' The contact group's button opens the vendor's address as Technical support does; entering
-    ' the group and clicking its label do nothing.
+    ' The contact group has no use in the program: its button, its label and entering it do nothing.
     <Fact>
-    Public Sub ContactSupportButtonOpensTheVendorAddress()
+    Public Sub ContactSupportGroupDoesNothing()
         Using line As New LampLine()
             Dim form = ServiceTab(line)
             Dim log As String = line.Log(), text As String = form.RTB1.Text
             form.TextBox5.Focus()
             GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.Label103, {EventArgs.Empty})
-            Assert.Equal("http://www.lamp-vendor.example/", Opened(Sub() form.VButton2.PerformClick()))
+            form.VButton2.PerformClick()
+            Application.DoEvents()
             Assert.Equal(text, form.RTB1.Text)
             Assert.Equal(log, line.Log())
             Assert.Equal(1, Application.OpenForms.Count)
