@@ -167,13 +167,19 @@ Public Class ConnectionTests
                                                               If f <> 0 Then Environment.FailFast(text)
                                                           End Sub
 
+    ' A menu item as the user reaches it: a title on the form's menu strip, then an item under it.
+    Private Shared Function Menu(ByVal form As Form, ByVal title As String, ByVal item As String) As ToolStripItem
+        Dim top = form.MainMenuStrip.Items.OfType(Of ToolStripMenuItem)().Single(Function(i) i.Text = title)
+        Return top.DropDownItems.OfType(Of ToolStripItem)().Single(Function(i) i.Text = item)
+    End Function
+
     <Fact>
     Public Sub ClosingSavesIniAndMenuShowsAboutIniPathAndSupportAddress()
         Using line As New LampLine("--version", "3.4")
             Dim form = Connected(line)
             form.enable_tcrit = 1
             File.Delete(LampLine.IniPath)
-            form.ExitToolStripMenuItem.PerformClick()
+            Menu(form, "&File", "E&xit").PerformClick()
             Assert.True(form.IsDisposed)
             Assert.Equal({"[Settings]", "Comportname=" & line.Port, "Enable_tcrit=1"}, File.ReadAllLines(LampLine.IniPath).Where(Function(s) s <> ""))
             ' The next start reads it back.
@@ -183,16 +189,16 @@ Public Class ConnectionTests
             Assert.Equal(1, form.enable_tcrit)
             form.Button2.PerformClick()
 
-            form.AboutToolStripMenuItem.PerformClick()
+            Menu(form, "&Help", "&About").PerformClick()
             Dim about = Application.OpenForms.OfType(Of DrasaRex.firmware)().Single()
             Assert.Equal("Lamp firmware version: 3.4", about.Label2.Text)
 
             Dialogs.Reset()
             Dialogs.Answer("OK")
-            form.PołożeniePlikuiniToolStripMenuItem.PerformClick()
+            Menu(form, "&Help", "Settings file &location").PerformClick()
             Assert.Equal({Path.GetDirectoryName(LampLine.IniPath) & "\MIREREX.ini"}, Dialogs.Seen)
 
-            Assert.Equal("http://www.lamp-vendor.example/", Opened(Sub() form.TechnicalSupportToolStripMenuItem.PerformClick()))
+            Assert.Equal("http://www.lamp-vendor.example/", Opened(Sub() Menu(form, "&Help", "&Technical support").PerformClick()))
         End Using
     End Sub
 End Class
