@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports System.Runtime.InteropServices
 
-' Connection and service jobs against the lamp stand-in.
+' Connection and menu jobs against the lamp stand-in.
 Public Class ConnectionTests
 
     ' A state file for the stand-in, lines ADDRESS=VALUE.
@@ -127,10 +127,9 @@ Public Class ConnectionTests
         End Using
     End Sub
 
-    ' What an action hands to the system's opener (Process.Start). A fake xdg-open first on PATH
-    ' records its argument, so no browser opens. Mono 6.8 never runs it: it looks the address up as
-    ' a program, finds the opener, yet gives up and throws Win32Exception; Mono's own process trace
-    ' then shows the address it was handed.
+    ' What an action hands to the system's opener. A fake xdg-open first on PATH records it, so no
+    ' browser opens; Mono 6.8 finds it but never runs it and throws, and its process trace shows
+    ' the address instead.
     Private Shared Function Opened(ByVal action As Action) As String
         Dim bin As String = Path.Combine(Path.GetTempPath(), "fakeopener")
         Directory.CreateDirectory(bin)
