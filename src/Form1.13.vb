@@ -303,7 +303,7 @@ Partial Public Class Form1
         new_counter = 0
         VProgressBar1a.Maximum = 1024
         VProgressBar1a.Minimum = 0
-        For line_counter = 0 To 1024
+        For line_counter = 0 To 1023
             VProgressBar1a.Value = line_counter
             VProgressBar1a.Update()
             currentline = values(line_counter)
@@ -319,6 +319,18 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Label106_Click(sender As Object, e As EventArgs) Handles Label106.Click
+
+    End Sub
+
+    Private Sub VButton2_Click(sender As Object, e As EventArgs) Handles VButton2.Click
+
+    End Sub
+
+    Private Sub GroupBox35_Enter(sender As Object, e As EventArgs) Handles GroupBox35.Enter
+
+    End Sub
+
+    Private Sub Label103_Click(sender As Object, e As EventArgs) Handles Label103.Click
 
     End Sub
 
