@@ -5,18 +5,16 @@ Imports System.Drawing
 Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Class ChartArea
+        Inherits ChartNamedElement
+
         Private ReadOnly _axisX As Axis
         Private ReadOnly _axisY As Axis
         Private ReadOnly _area3DStyle As New ChartArea3DStyle()
-
-        Friend Owner As Chart
 
         Public Sub New()
             _axisX = New Axis(Me)
             _axisY = New Axis(Me)
         End Sub
-
-        Public Property Name As String = ""
 
         Public ReadOnly Property AxisX As Axis
             Get

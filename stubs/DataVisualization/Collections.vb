@@ -6,8 +6,15 @@ Imports System.Collections.ObjectModel
 
 Namespace System.Windows.Forms.DataVisualization.Charting
 
-    Public Class ChartAreaCollection
-        Inherits Collection(Of ChartArea)
+    ' A chart area or a series: named, and repainting the chart that holds it.
+    Public MustInherit Class ChartNamedElement
+        Friend Owner As Chart
+
+        Public Property Name As String = ""
+    End Class
+
+    Public Class ChartNamedElementCollection(Of T As ChartNamedElement)
+        Inherits Collection(Of T)
 
         Private ReadOnly _chart As Chart
 
@@ -15,54 +22,35 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             _chart = chart
         End Sub
 
-        Default Public Overloads ReadOnly Property Item(name As String) As ChartArea
+        Default Public Overloads ReadOnly Property Item(name As String) As T
             Get
-                For Each area In Me
-                    If area.Name = name Then Return area
+                For Each element In Me
+                    If element.Name = name Then Return element
                 Next
-                Throw New ArgumentException("No chart area named '" & name & "'.", NameOf(name))
+                Throw New ArgumentException("No " & GetType(T).Name & " named '" & name & "'.", NameOf(name))
             End Get
         End Property
 
-        Protected Overrides Sub InsertItem(index As Integer, item As ChartArea)
+        Protected Overrides Sub InsertItem(index As Integer, item As T)
             MyBase.InsertItem(index, item)
             item.Owner = _chart
-            _chart.Invalidate()
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
             _chart.Invalidate()
         End Sub
     End Class
 
-    Public Class SeriesCollection
-        Inherits Collection(Of Series)
-
-        Private ReadOnly _chart As Chart
+    Public Class ChartAreaCollection
+        Inherits ChartNamedElementCollection(Of ChartArea)
 
         Friend Sub New(chart As Chart)
-            _chart = chart
+            MyBase.New(chart)
         End Sub
+    End Class
 
-        Default Public Overloads ReadOnly Property Item(name As String) As Series
-            Get
-                For Each s In Me
-                    If s.Name = name Then Return s
-                Next
-                Throw New ArgumentException("No series named '" & name & "'.", NameOf(name))
-            End Get
-        End Property
+    Public Class SeriesCollection
+        Inherits ChartNamedElementCollection(Of Series)
 
-        Protected Overrides Sub InsertItem(index As Integer, item As Series)
-            MyBase.InsertItem(index, item)
-            item.Owner = _chart
-            _chart.Invalidate()
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            _chart.Invalidate()
+        Friend Sub New(chart As Chart)
+            MyBase.New(chart)
         End Sub
     End Class
 

@@ -5,17 +5,15 @@ Imports System.Drawing
 Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Class Series
+        Inherits ChartNamedElement
+
         Private ReadOnly _points As DataPointCollection
         Private _chartType As SeriesChartType
         Private _color As Color
 
-        Friend Owner As Chart
-
         Public Sub New()
             _points = New DataPointCollection(Me)
         End Sub
-
-        Public Property Name As String = ""
 
         ''' <summary>Name of the chart area it is drawn in; empty means the first.</summary>
         Public Property ChartArea As String = ""

@@ -1,6 +1,6 @@
 ' Lamp.vb - a stand-in for the lamp (the LED aquarium lamp, a device), written for this project's
 ' tests. It is not the lamp's firmware and copies nothing from it: it plays the lamp's side of the
-' serial line as DrasaRex's own code speaks it (see /work/shared/NOTES.md), on one end of a pty
+' serial line as DrasaRex's own code speaks it (see shared/NOTES.md), on one end of a pty
 ' pair, keeping the lamp's state itself.
 '
 '   mono lamp.exe PORT [options]        PORT: the pty (or socat link) the stand-in listens on
@@ -30,15 +30,12 @@ Module Lamp
     Private FwVersion As String = "1.05"
     Private Temp1 As String = "235"
     Private Temp2 As String = "240"
-    Private Moon As String = "10"
-    Private ReadOnly FixedReplies As New Dictionary(Of String, String)(StringComparer.Ordinal)
+    Private Const Moon As String = "10"
     Private LogPath, DumpPath, StatePath, ImagePath As String
     Private NakBlock As Integer = 0
     Private NakDone As Boolean = False          ' --nak-block acts once per run
-    Private AckEot As Boolean = False
     Private Quiet As Boolean = False
-    Private DelayMs As Integer = 0
-    Private IdleMs As Integer = 10000
+    Private Const IdleMs As Integer = 10000     ' silence that drops a half-received command or block
 
     ' The lamp's state.
     Private ReadOnly Words As New SortedDictionary(Of Long, Integer)
@@ -59,16 +56,11 @@ Module Lamp
   --version TEXT     reply to #88 (default 1.05)
   --temp1 N          reply to #4, tenths of a degree (default 235)
   --temp2 N          reply to #28 (default 240)
-  --moon N           reply to #5 (default 10)
-  --reply CMD=TEXT   fixed reply for command CMD (e.g. --reply 202=Busy, --reply 2=ERR); repeatable
   --state FILE       initial words, lines ADDRESS=VALUE (a --dump file can be fed back)
   --dump FILE        state file rewritten before each state-changing reply and after an upload
   --log FILE         log file (truncated at start), one line per command/upload step
   --image FILE       write the received firmware image (padded, as sent) at EOT
   --nak-block N      answer NAK to upload block N (1-based), once per run (CRC ERROR branch)
-  --ack-eot          answer EOT with ACK (default: no answer; the program never reads one)
-  --delay MS         wait MS before every reply (default 0)
-  --idle-timeout MS  drop a half-received command/block after MS of silence (default 10000)
   --quiet            log to the --log file only, not stdout"
 
     Function Main(argv As String()) As Integer
@@ -87,22 +79,12 @@ Module Lamp
                     Case "--version" : FwVersion = nextArg()
                     Case "--temp1" : Temp1 = nextArg()
                     Case "--temp2" : Temp2 = nextArg()
-                    Case "--moon" : Moon = nextArg()
-                    Case "--reply"
-                        Dim r = nextArg()
-                        Dim eq = r.IndexOf("="c)
-                        If eq <= 0 Then Throw New ArgumentException("--reply wants CMD=TEXT")
-                        FixedReplies("#" & r.Substring(0, eq).TrimStart("#"c)) = r.Substring(eq + 1)
                     Case "--state" : StatePath = nextArg()
                     Case "--dump" : DumpPath = nextArg()
                     Case "--log" : LogPath = nextArg()
                     Case "--image" : ImagePath = nextArg()
                     Case "--nak-block" : NakBlock = Integer.Parse(nextArg(), CultureInfo.InvariantCulture)
-                    Case "--ack-eot" : AckEot = True
-                    Case "--delay" : DelayMs = Integer.Parse(nextArg(), CultureInfo.InvariantCulture)
-                    Case "--idle-timeout" : IdleMs = Integer.Parse(nextArg(), CultureInfo.InvariantCulture)
                     Case "--quiet" : Quiet = True
-                    Case "-h", "--help" : Console.WriteLine(Usage) : Return 0
                     Case Else
                         If a.StartsWith("--", StringComparison.Ordinal) OrElse port IsNot Nothing Then Throw New ArgumentException("unknown argument " & a)
                         port = a
@@ -170,7 +152,6 @@ Module Lamp
 
             Dim reply = Answer(cmd, args)
             Log(cmd & If(args.Count > 0, " ", "") & String.Join(" ", args.ConvertAll(Function(s) If(s.Length = 0, """""", Show(s)))) & " => " & Show(reply))
-            If DelayMs > 0 Then Threading.Thread.Sleep(DelayMs)
             Dim bytes = Latin1.GetBytes(reply)
             Dim framed(bytes.Length) As Byte
             bytes.CopyTo(framed, 0)
@@ -216,8 +197,6 @@ Module Lamp
             Case "#100", "#202", "#215" : reply = "Resetting..."
             Case Else : reply = "Unknown command"
         End Select
-        Dim fixedReply As String = Nothing
-        If FixedReplies.TryGetValue(cmd, fixedReply) Then reply = fixedReply
         Return reply
     End Function
 
@@ -264,8 +243,7 @@ Module Lamp
                 Uploads += 1 : UploadBlocks = blocks : UploadBytes = data.Length
                 If ImagePath IsNot Nothing Then File.WriteAllBytes(ImagePath, data)
                 Dump()
-                Log("upload done: " & blocks & " blocks, " & data.Length & " bytes (" & unpadded & " before trailing 26 padding; " & braces & " ""{"" taken)" & If(AckEot, "; EOT ACKed", ""))
-                If AckEot Then line.Write({ACK})
+                Log("upload done: " & blocks & " blocks, " & data.Length & " bytes (" & unpadded & " before trailing 26 padding; " & braces & " ""{"" taken)")
                 Return -1
             End If
             If b <> SOH Then
