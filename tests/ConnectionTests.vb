@@ -4,13 +4,6 @@ Imports System.Runtime.InteropServices
 ' Connection and menu jobs against the lamp stand-in.
 Public Class ConnectionTests
 
-    ' A state file for the stand-in, lines ADDRESS=VALUE.
-    Friend Shared Function StateFile(ParamArray lines As String()) As String
-        Dim file As String = Path.GetTempFileName()
-        IO.File.WriteAllLines(file, lines)
-        Return file
-    End Function
-
     ' Lets the form run (timers, dialogs) until the condition holds or ms have passed.
     Friend Shared Sub Wait(ByVal until As Func(Of Boolean), ByVal ms As Integer)
         Dim clock = Diagnostics.Stopwatch.StartNew()
@@ -20,18 +13,10 @@ Public Class ConnectionTests
         End While
     End Sub
 
-    ' The main form, connected with the Connect button.
-    Friend Shared Function Connected(ByVal line As LampLine) As DrasaRex.Form1
-        Dim form = line.OpenForm()
-        form.Button2.PerformClick()
-        Assert.Contains("Lamp ready to use", form.RTB1.Text)
-        Return form
-    End Function
-
     <Fact>
     Public Sub ConnectReadsTimersAndEnablesTabs()
-        Using line As New LampLine("--version", "2.17", "--state", StateFile("18=3600", "1100=450", "1102=605", "1104=60", "1106=1439", "1110=720", "1112=5", "1114=1320"))
-            Dim form = Connected(line)
+        Using line As New LampLine("--version", "2.17", "--state", LampLine.StateFile("18=3600", "1100=450", "1102=605", "1104=60", "1106=1439", "1110=720", "1112=5", "1114=1320"))
+            Dim form = line.Connect()
             Assert.Contains("Firmware version: 2.17", form.RTB1.Text)
             Assert.Equal(2.17, form.frmver)
             Assert.Equal(60D, form.Find(Of NumericUpDown)("NumericUpDown5").Value)
@@ -81,8 +66,8 @@ Public Class ConnectionTests
 
     <Fact>
     Public Sub SendClockSendsNowOrTheTypedTime()
-        Using line As New LampLine("--state", StateFile("968=5"))
-            Dim form = Connected(line)
+        Using line As New LampLine("--state", LampLine.StateFile("968=5"))
+            Dim form = line.Connect()
             form.TabControl1.SelectedTab = form.TabPage2
             Wait(Function() False, 1200)
             form.Button5.PerformClick()
@@ -101,7 +86,7 @@ Public Class ConnectionTests
     <Fact>
     Public Sub ResetSends100()
         Using line As New LampLine()
-            Dim form = Connected(line)
+            Dim form = line.Connect()
             form.TabControl1.SelectedTab = form.TabPage9
             Application.DoEvents()
             form.Button23.PerformClick()
@@ -120,7 +105,7 @@ Public Class ConnectionTests
             Assert.DoesNotContain("#4", line.Log())
             Assert.Equal("--", form.Label42.Text)
             form.Close()
-            form = Connected(line)
+            form = line.Connect()
             Wait(Function() form.Label28.Text <> "--", 15000)
             Assert.Equal("21.5" & ChrW(&HBA) & "C", form.Label42.Text)
             Assert.Equal("19.8" & ChrW(&HBA) & "C", form.Label28.Text)
@@ -175,7 +160,7 @@ Public Class ConnectionTests
     <Fact>
     Public Sub ClosingSavesIniAndMenuShowsAboutIniPathAndSupportAddress()
         Using line As New LampLine("--version", "3.4")
-            Dim form = Connected(line)
+            Dim form = line.Connect()
             form.enable_tcrit = 1
             File.Delete(LampLine.IniPath)
             Menu(form, "&File", "E&xit").PerformClick()

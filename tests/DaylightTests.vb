@@ -1,12 +1,6 @@
 ' Daylight curve, timers, moon and the on/off timer, driven through Form1 against the lamp stand-in.
 Public Class DaylightTests
 
-    Private Shared Function Connected(ByVal line As LampLine) As DrasaRex.Form1
-        Dim form = line.OpenForm()
-        form.Button2.PerformClick()
-        Return form
-    End Function
-
     ' Timers 1100..1114: 08:00-10:00, 12:00-13:00, 15:00-16:00, 18:00-20:00; ramp 18 = 1800 s.
     Private Shared ReadOnly Timers As String = Path.Combine(LampLine.RepoRoot, "tests", "data", "daylight.state")
 
@@ -18,16 +12,10 @@ Public Class DaylightTests
         Return String.Join(" ", form.Chart1.Series(name).Points.Select(Function(p) p.XValue & "," & p.YValues(0)))
     End Function
 
-    Private Shared Sub Show(ByVal form As DrasaRex.Form1, ByVal page As TabPage)
-        form.TabControl1.SelectedTab = page
-        Application.DoEvents()
-    End Sub
-
     <Fact>
     Public Sub DaylightCurveFollowsItsInputsAndClears()
         Using line As New LampLine("--state", Timers)
-            Dim form = Connected(line)
-            Show(form, form.TabPage3)
+            Dim form = line.Connect("TabPage3")
             Dim ramp = form.Find(Of NumericUpDown)("NumericUpDown5")
             Dim check6 = form.Find(Of CheckBox)("CheckBox6")
             Assert.Equal(30D, ramp.Value)
@@ -60,8 +48,7 @@ Public Class DaylightTests
     <Fact>
     Public Sub TimersReadWriteAndDrawFourPulses()
         Using line As New LampLine("--state", Timers)
-            Dim form = Connected(line)
-            Show(form, form.TabPage3)
+            Dim form = line.Connect("TabPage3")
             Dim ramp = form.Find(Of NumericUpDown)("NumericUpDown5")
             Dim check8 = form.Find(Of CheckBox)("CheckBox8")
             Dim button16 = form.Find(Of Button)("Button16")
@@ -99,8 +86,7 @@ Public Class DaylightTests
     <Fact>
     Public Sub TimerEndsStayNoEarlierThanStartsAndRedraw()
         Using line As New LampLine("--state", Timers)
-            Dim form = Connected(line)
-            Show(form, form.TabPage3)
+            Dim form = line.Connect("TabPage3")
             form.Find(Of CheckBox)("CheckBox8").Checked = True
 
             SetTime(form.DateTimePicker13, "11:00")
@@ -128,8 +114,7 @@ Public Class DaylightTests
     <Fact>
     Public Sub MoonSendsDayCountAndSwitchesAndReadsThemBack()
         Using line As New LampLine()
-            Dim form = Connected(line)
-            Show(form, form.TabPage8)
+            Dim form = line.Connect("TabPage8")
             Dim picker5 = form.Find(Of DateTimePicker)("DateTimePicker5")
             Dim moonPower = form.Find(Of NumericUpDown)("NumericUpDown2")
             Dim boxes = {"CheckBox7", "CheckBox2", "CheckBox31"}.Select(Function(n) form.Find(Of CheckBox)(n)).ToArray()
@@ -165,8 +150,7 @@ Public Class DaylightTests
     <Fact>
     Public Sub MoonPhaseNamesByDistanceFromToday()
         Using line As New LampLine()
-            Dim form = Connected(line)
-            Show(form, form.TabPage8)
+            Dim form = line.Connect("TabPage8")
             Dim picker5 = form.Find(Of DateTimePicker)("DateTimePicker5")
             For Each c In {New With {.Ago = 3, .Text = "Full moon"}, New With {.Ago = 15, .Text = "New moon"},
                            New With {.Ago = 33, .Text = "I quarter"}, New With {.Ago = 20, .Text = "II quarter"},
@@ -181,8 +165,7 @@ Public Class DaylightTests
     <Fact>
     Public Sub OnOffTimerWritesAndReadsBack()
         Using line As New LampLine()
-            Dim form = Connected(line)
-            Show(form, form.TabPage8)
+            Dim form = line.Connect("TabPage8")
             Dim check9 = form.Find(Of CheckBox)("CheckBox9")
             Dim button64 = form.Find(Of Button)("Button64")
             Dim button65 = form.Find(Of Button)("Button65")

@@ -21,20 +21,6 @@ Public Class ParTableTests
         Return String.Join(" ", chart.Series(name).Points.Select(Function(p) p.XValue & ":" & p.YValues(0)))
     End Function
 
-    Private Shared Function Connect(line As LampLine) As DrasaRex.Form1
-        Dim form = line.OpenForm()
-        form.Button2.PerformClick()
-        Assert.Contains("Lamp ready to use", form.RTB1.Text)
-        Return form
-    End Function
-
-    ' The stand-in's initial words; it reads them once, as it starts.
-    Private Shared Function StateFile(ParamArray words As String()) As String
-        Dim f As String = Path.Combine(Path.GetTempPath(), "partable-tests.state")
-        File.WriteAllLines(f, words)
-        Return f
-    End Function
-
     <Fact>
     Public Sub PickRowFillsEditorsSlidersAndLabels()
         Using line As New LampLine()
@@ -132,8 +118,8 @@ Public Class ParTableTests
 
     <Fact>
     Public Sub ReadAndSendTableThroughRowAddresses()
-        Using line As New LampLine("--state", StateFile("32=600", "34=660", "36=10", "38=20", "40=30", "42=40", "44=50", "46=60", "48=70", "50=80", "826=99", "828=1", "830=7"))
-            Dim form = Connect(line)
+        Using line As New LampLine("--state", LampLine.StateFile("32=600", "34=660", "36=10", "38=20", "40=30", "42=40", "44=50", "46=60", "48=70", "50=80", "826=99", "828=1", "830=7"))
+            Dim form = line.Connect()
             form.Button6.PerformClick()
             Assert.Equal(Row(1, "10:00", "11:00", 10, 20, 30, 40, 50, 60, 70, 80), form.ListBox1.Items(0))
             Assert.Equal(Row(2, "00:00", "00:00", 0, 0, 0, 0, 0, 0, 0, 0), form.ListBox1.Items(1))
@@ -151,7 +137,7 @@ Public Class ParTableTests
 
     <Fact>
     Public Sub ChartsDrawTickedChannelsAndSpectrumAndFirstStartComesFromAddress4()
-        Using line As New LampLine("--state", StateFile("4=450"))
+        Using line As New LampLine("--state", LampLine.StateFile("4=450"))
             Dim form = line.OpenForm()
             form.ListBox1.Items(0) = Row(1, "06:00", "08:00", 5, 5, 5, 5, 5, 5, 5, 5)
             form.ListBox1.Items(1) = Row(2, "08:01", "12:00", 11, 12, 13, 14, 15, 16, 17, 18)
@@ -179,8 +165,8 @@ Public Class ParTableTests
     <Fact>
     Public Sub ScenarioIsSavedFromLampOpenedLoadedAndSent()
         Dim pss As String = Path.Combine(Path.GetTempPath(), "scenario" & Guid.NewGuid().ToString("N") & ".pss")
-        Using line As New LampLine("--state", StateFile("32=600", "34=660", "36=10", "832=3"))
-            Dim form = Connect(line)
+        Using line As New LampLine("--state", LampLine.StateFile("32=600", "34=660", "36=10", "832=3"))
+            Dim form = line.Connect()
             Dialogs.Answer("Cancel")
             form.Find(Of Button)("Button55").PerformClick()
             Dim text As String = form.RichTextBox1.Text
@@ -253,7 +239,7 @@ Public Class ParTableTests
     <Fact>
     Public Sub BaliProgramMountsBlocksTableReadAndUnmounts()
         Using line As New LampLine()
-            Dim form = Connect(line)
+            Dim form = line.Connect()
             form.RichTextBox2.Text = "600,660,10,20,"
             form.Button24.PerformClick()
             Assert.Equal({480, 1224, 0, 100}, {line.Word(4), line.Word(6), line.Word(18), line.Word(8)})

@@ -1,14 +1,5 @@
-Imports DrasaRex.Tests.ConnectionTests
-
 ' The service tab's jobs against the lamp stand-in.
 Public Class ServiceTests
-
-    Private Shared Function ServiceTab(ByVal line As LampLine) As DrasaRex.Form1
-        Dim form = Connected(line)
-        form.TabControl1.SelectedTab = form.TabPage9
-        Application.DoEvents()
-        Return form
-    End Function
 
     ' All words of the stand-in's state file.
     Private Shared Function Memory(ByVal line As LampLine) As Dictionary(Of Integer, Integer)
@@ -33,8 +24,8 @@ Public Class ServiceTests
     <Fact>
     Public Sub FirmwareUploadWithAndWithoutResetSendsEveryBlock()
         Dim image As String = Path.GetTempFileName(), padded As Byte() = Nothing
-        Using line As New LampLine("--image", image, "--state", StateFile("2=7"))
-            Dim form = ServiceTab(line)
+        Using line As New LampLine("--image", image, "--state", LampLine.StateFile("2=7"))
+            Dim form = line.Connect("TabPage9")
             ' Without the reset, 300 bytes: three blocks.
             Dialogs.Answer("Open", Firmware(300, padded))
             form.VButton1.PerformClick()
@@ -68,7 +59,7 @@ Public Class ServiceTests
     Public Sub FirmwareBlockRefusedLogsCrcErrorAndClosesThePort()
         Dim padded As Byte() = Nothing
         Using line As New LampLine("--nak-block", "2")
-            Dim form = ServiceTab(line)
+            Dim form = line.Connect("TabPage9")
             Dialogs.Answer("Open", Firmware(300, padded))
             form.VButton1.PerformClick()
             Assert.EndsWith("2 2 21 CRC ERROR" & vbCr, form.RTB1.Text)
@@ -79,8 +70,8 @@ Public Class ServiceTests
 
     <Fact>
     Public Sub EraseAsksThenZeroesEvenAddressesAndResets()
-        Using line As New LampLine("--state", StateFile("0=9", "2=9", "4=9", "1001=9", "2000=9", "2002=9"))
-            Dim form = ServiceTab(line)
+        Using line As New LampLine("--state", LampLine.StateFile("0=9", "2=9", "4=9", "1001=9", "2000=9", "2002=9"))
+            Dim form = line.Connect("TabPage9")
             Dialogs.Reset()
             Dialogs.Answer("No")
             form.Button26.PerformClick()
@@ -101,8 +92,8 @@ Public Class ServiceTests
     <Fact>
     Public Sub BackupSavesAndClosesAndRestoreWritesTheValuesBack()
         Dim mbf As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".mbf")
-        Using line As New LampLine("--state", StateFile("2=11", "4=22", "2048=99", "2050=77"))
-            Dim form = ServiceTab(line)
+        Using line As New LampLine("--state", LampLine.StateFile("2=11", "4=22", "2048=99", "2050=77"))
+            Dim form = line.Connect("TabPage9")
             Dialogs.Answer("Save", mbf)
             form.Button59.PerformClick()
             Assert.True(form.IsDisposed)
@@ -112,8 +103,8 @@ Public Class ServiceTests
             Assert.Equal({"11", "22", "0"}, values.Take(3))
             Assert.Equal("99", values(1023))
         End Using
-        Using line As New LampLine("--state", StateFile("2050=77"))
-            Dim form = ServiceTab(line)
+        Using line As New LampLine("--state", LampLine.StateFile("2050=77"))
+            Dim form = line.Connect("TabPage9")
             Dialogs.Answer("Open", mbf)
             form.Button78.PerformClick()
             Assert.Equal("Lamp configuration successfully restored!", form.RTB1.Text)
@@ -124,8 +115,8 @@ Public Class ServiceTests
 
     <Fact>
     Public Sub DefaultsWriteTheTypedValuesThenNameAndCountdown()
-        Using line As New LampLine("--state", StateFile("btname=old"))
-            Dim form = ServiceTab(line)
+        Using line As New LampLine("--state", LampLine.StateFile("btname=old"))
+            Dim form = line.Connect("TabPage9")
             ' Empty pieces are dropped; fewer than 1025 values throw once they run out.
             form.RichTextBox6.Text = "5,,6,7,"
             Assert.Throws(Of IndexOutOfRangeException)(Sub() form.Button1.PerformClick())
@@ -144,8 +135,8 @@ Public Class ServiceTests
 
     <Fact>
     Public Sub BluetoothNameFromButtonsServiceCodeAndList()
-        Using line As New LampLine("--state", StateFile("btname=old"))
-            Dim form = ServiceTab(line)
+        Using line As New LampLine("--state", LampLine.StateFile("btname=old"))
+            Dim form = line.Connect("TabPage9")
             form.Button22.PerformClick()
             Assert.EndsWith("OK" & vbCr & "Factory settings restored" & vbCr, form.RTB1.Text)
             Dim restored As String = line.State("btname")
@@ -173,7 +164,7 @@ Public Class ServiceTests
     <Fact>
     Public Sub ContactSupportGroupDoesNothing()
         Using line As New LampLine()
-            Dim form = ServiceTab(line)
+            Dim form = line.Connect("TabPage9")
             Dim log As String = line.Log(), text As String = form.RTB1.Text
             form.TextBox5.Focus()
             GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.Label103, {EventArgs.Empty})

@@ -7,20 +7,7 @@ Public Class SettingsTests
 
     ' A lamp holding the given words (ADDR=VALUE).
     Private Shared Function Lamp(ParamArray words As String()) As LampLine
-        Dim file As String = Path.GetTempFileName()
-        IO.File.WriteAllLines(file, words)
-        Dim line As New LampLine("--state", file)
-        IO.File.Delete(file)
-        Return line
-    End Function
-
-    ' Connects as a user does and shows the tab page the job sits on.
-    Private Shared Function Connect(line As LampLine, page As String) As DrasaRex.Form1
-        Dim form = line.OpenForm()
-        form.Button2.PerformClick()
-        If page IsNot Nothing Then form.TabControl1.SelectedTab = form.Find(Of TabPage)(page)
-        Application.DoEvents()
-        Return form
+        Return New LampLine("--state", LampLine.StateFile(words))
     End Function
 
     ' The "#2" writes the lamp logged after the first `skip` log characters, as "ADDR=VALUE".
@@ -39,7 +26,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub SettingsTabSendsReadsPresetsAndLightTest()
         Using line = Lamp()
-            Dim form = Connect(line, "TabPage2")
+            Dim form = line.Connect("TabPage2")
             form.NumericUpDown3.Value = 45
             form.Button11.PerformClick()
             Assert.Equal(45, line.Word(920))
@@ -85,7 +72,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub OutputLevelUntickedSends100AndPresetsWithoutPickSendCommonOnce()
         Using line = Lamp()
-            Dim form = Connect(line, "TabPage2")
+            Dim form = line.Connect("TabPage2")
             form.CheckBox1.Checked = False
             form.Button9.PerformClick()
             Assert.Equal(100, line.Word(8))
@@ -100,7 +87,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub AdjSendsAllAndReadsNegativesBack()
         Using line = Lamp()
-            Dim form = Connect(line, "TabPage2")
+            Dim form = line.Connect("TabPage2")
             Dim boxes = Enumerable.Range(1, 7).Select(Function(i) form.Find(Of vNumericUpDown)("VNumericUpDown" & i)).ToArray()
             Dim values As Decimal() = {-5, -4, -1, 0, 1, 3, 5}
             For i = 0 To 6 : boxes(i).Value = values(i) : Next
@@ -115,7 +102,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub CloudsSendReadStartAndScroll()
         Using line = Lamp()
-            Dim form = Connect(line, Nothing)
+            Dim form = line.Connect()
             form.TrackBar1.Value = 50
             form.TrackBar2.Value = 30
             form.ComboBox5.SelectedIndex = 2
@@ -154,7 +141,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub CloudsReadCustomOffsetAndRoundStart()
         Using line = Lamp("936=85", "938=0", "968=2", "934=0")
-            Dim form = Connect(line, Nothing)
+            Dim form = line.Connect()
             form.ComboBox5.SelectedIndex = 0
             form.VCheckBox2.Checked = True
             form.Button70.PerformClick()
@@ -172,7 +159,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub LockTabAndManualMode()
         Using line = Lamp()
-            Dim form = Connect(line, "TabPage5")
+            Dim form = line.Connect("TabPage5")
             form.Button39.PerformClick()
             Assert.Equal(1, line.Word(2230))
             form.Button40.PerformClick()
@@ -189,7 +176,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub TubeCountersShowHoursLeftAndResetTicked()
         Using line = Lamp("2100=500", "2102=2000", "2104=100", "2106=1800")
-            Dim form = Connect(line, "TabPage5")
+            Dim form = line.Connect("TabPage5")
             form.Button51.PerformClick()
             Assert.Equal({1300, 0, 1700, 0}, {form.ProgressBar5.Value, form.ProgressBar2.Value, form.ProgressBar3.Value, form.ProgressBar4.Value})
 
@@ -208,7 +195,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub SwitchesSendAndSlidersRedrawSpectrum()
         Using line = Lamp()
-            Dim form = Connect(line, "TabPage5")
+            Dim form = line.Connect("TabPage5")
             Dim switches = {form.VTrackBar4, form.VTrackBar7, form.VTrackBar8, form.VTrackBar9}
             Dim labels = {form.Label14, form.Label40, form.Label43, form.Label16}
             Dim words = {916, 914, 904, 908}
@@ -261,7 +248,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub PointCreatorSendsUvThroughFormWrite()
         Using line = Lamp()
-            Dim form = Connect(line, Nothing)
+            Dim form = line.Connect()
             Dim creator = DrasaRex.My.MyProject.Forms.pointcreator
             creator.Show()
             creator.VTrackBar5.Value = 40

@@ -47,11 +47,28 @@ Public Class LampLine
         If Port Is Nothing Then Throw New InvalidOperationException("the lamp line did not start")
     End Sub
 
+    ' A state file for the stand-in's initial words, lines ADDRESS=VALUE.
+    Public Shared Function StateFile(ParamArray lines As String()) As String
+        Dim file As String = Path.GetTempFileName()
+        IO.File.WriteAllLines(file, lines)
+        Return file
+    End Function
+
     ' Opens the main form (the program's default instance) with MIREREX.ini pointing at the line.
     Public Function OpenForm() As DrasaRex.Form1
         File.WriteAllLines(IniPath, {"[Settings]", "Comportname=" & Port, "Enable_tcrit=0"})
         Dim form As DrasaRex.Form1 = DrasaRex.My.MyProject.Forms.Form1
         form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    ' The main form, connected with the Connect button, showing the tab page a job sits on.
+    Public Function Connect(Optional ByVal page As String = Nothing) As DrasaRex.Form1
+        Dim form As DrasaRex.Form1 = OpenForm()
+        form.Button2.PerformClick()
+        Assert.Contains("Lamp ready to use", form.RTB1.Text)
+        If page IsNot Nothing Then form.TabControl1.SelectedTab = form.Find(Of TabPage)(page)
         Application.DoEvents()
         Return form
     End Function
