@@ -245,10 +245,9 @@ Partial Public Class Form1
         saver.Title = "Save backup file "
         saver.ShowDialog(Me)
         Try
-            ' File.AppendText adds to an existing file rather than replacing it. RTF markup is
-            ' written, not plain text, so the restore must load it back through a RichTextBox's
-            ' Rtf property.
-            siw = IO.File.AppendText(saver.FileName)
+            ' File.CreateText replaces an existing file. RTF markup is written, not plain text, so
+            ' the restore must load it back through a RichTextBox's Rtf property.
+            siw = IO.File.CreateText(saver.FileName)
             siw.Write(RichTextBox5.Rtf)
             siw.Flush()
 

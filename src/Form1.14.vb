@@ -111,10 +111,9 @@ Partial Public Class Form1
         Dim x As Integer
 
         Dim pozycja As Integer
-        ' lc stays 1 while rows are rewritten and returns to 0 before the final read_item.
+        ' lc stays 1 while rows are rewritten and returns to 0 at the end.
         lc = 1
-        ' With nothing selected only the message is shown, but lc is still reset and read_item
-        ' still runs below.
+        ' With nothing selected only the message is shown and lc is reset.
         If ListBox1.SelectedItem = Nothing Then
             MsgBox("Select item!")
         Else
@@ -124,11 +123,11 @@ Partial Public Class Form1
 
             read_item()
 
-            ' Walking from 38 down to pozycja copies each entry one slot lower before its old slot
+            ' Walking from 38 down to pozycja - 1 copies each entry one slot lower before its old slot
             ' is rewritten; counting upward would copy one entry over all the rest. Index 39
             ' receives entry 38, so the list must already hold at least 40 items, and the former
             ' last entry drops off.
-            For x = 38 To pozycja Step -1
+            For x = 38 To pozycja - 1 Step -1
 
                 w = ListBox1.Items(x)
                 ' Mid from character 3 drops the two-digit position number so the moved entry can
@@ -155,9 +154,9 @@ Partial Public Class Form1
             txt = txt & Format(NumericUpDown12.Value, "000") & "   "
             txt = txt & Format(NumericUpDown13.Value, "000")
             ListBox1.Items(xh) = txt
+            read_item()
         End If
         lc = 0
-        read_item()
     End Sub
 
 
@@ -175,9 +174,9 @@ Partial Public Class Form1
             max = 1
             RTB1.Text = RTB1.Text & " pozycja:" & pozycja
             read_item()
-            ' Each entry after pozycja moves up one index and is renumbered to match its new
-            ' 1-based position.
-            For x = pozycja To 38
+            ' The picked entry is removed: each entry after it moves up one index and is
+            ' renumbered to match its new 1-based position.
+            For x = pozycja - 1 To 38
                 w = ListBox1.Items(x + 1)
                 sX = Mid(w, 3, 71)
                 txt = Format(x + 1, "00") + sX
@@ -200,9 +199,9 @@ Partial Public Class Form1
             txt = txt & Format(NumericUpDown12.Value, "000") & "   "
             txt = txt & Format(NumericUpDown13.Value, "000")
             ListBox1.Items(x) = txt
+            read_item()
         End If
         lc = 0
-        read_item()
     End Sub
 
     Private Sub Button22_Click_2(sender As Object, e As EventArgs) Handles Button22.Click

@@ -74,20 +74,30 @@ Public Class ParTableTests
             For i = 0 To 39
                 form.ListBox1.Items(i) = Row(i + 1, "00:00", "23:59", i, i, i, i, i, i, i, i)
             Next
+            Dim before = form.ListBox1.Items.Cast(Of String).ToArray()
+            Dialogs.Reset()
+            Dialogs.Answer("OK")
+            Dialogs.Answer("OK")
+            form.Find(Of Button)("Button19").PerformClick()
+            form.Find(Of Button)("Button21").PerformClick()
+            Assert.Equal({"Select item!", "Select item!"}, Dialogs.Seen)
+            Assert.Equal(before, form.ListBox1.Items.Cast(Of String))
+
+            ' Insert doubles the picked row below itself; Delete removes the picked row.
             form.ListBox1.SelectedIndex = 4
             form.Find(Of Button)("Button19").PerformClick()
             Assert.Equal(Row(5, "00:00", "23:59", 4, 4, 4, 4, 4, 4, 4, 4), form.ListBox1.Items(4))
-            Assert.Equal(Row(6, "00:00", "23:59", 5, 5, 5, 5, 5, 5, 5, 5), form.ListBox1.Items(5))
+            Assert.Equal(Row(6, "00:00", "23:59", 4, 4, 4, 4, 4, 4, 4, 4), form.ListBox1.Items(5))
             Assert.Equal(Row(7, "00:00", "23:59", 5, 5, 5, 5, 5, 5, 5, 5), form.ListBox1.Items(6))
             Assert.Equal(Row(40, "00:00", "23:59", 38, 38, 38, 38, 38, 38, 38, 38), form.ListBox1.Items(39))
 
             form.ListBox1.SelectedIndex = 6
             form.Find(Of Button)("Button21").PerformClick()
-            Assert.Equal(Row(7, "00:00", "23:59", 5, 5, 5, 5, 5, 5, 5, 5), form.ListBox1.Items(6))
-            Assert.Equal(Row(8, "00:00", "23:59", 7, 7, 7, 7, 7, 7, 7, 7), form.ListBox1.Items(7))
+            Assert.Equal(Row(6, "00:00", "23:59", 4, 4, 4, 4, 4, 4, 4, 4), form.ListBox1.Items(5))
+            Assert.Equal(Row(7, "00:00", "23:59", 6, 6, 6, 6, 6, 6, 6, 6), form.ListBox1.Items(6))
             Assert.Equal(Row(39, "00:00", "23:59", 38, 38, 38, 38, 38, 38, 38, 38), form.ListBox1.Items(38))
             Assert.Equal(Row(40, "00:00", "23:59", 5, 5, 5, 5, 5, 5, 5, 5), form.ListBox1.Items(39))
-            Assert.Equal(40, form.ListBox1.Items.Count)
+            Assert.Equal(Enumerable.Range(1, 40).Select(Function(n) n.ToString("00")), form.ListBox1.Items.Cast(Of String).Select(Function(r) r.Substring(0, 2)))
 
             form.Find(Of Button)("Button8").PerformClick()
             Assert.Equal(Enumerable.Range(1, 40).Select(Function(n) Row(n, "00:00", "23:59", 100, 100, 100, 100, 100, 100, 100, 100)), form.ListBox1.Items.Cast(Of String))

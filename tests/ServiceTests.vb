@@ -90,11 +90,13 @@ Public Class ServiceTests
     End Sub
 
     <Fact>
-    Public Sub BackupSavesAndClosesAndRestoreWritesTheValuesBack()
+    Public Sub BackupSavesOverAnOlderFileAndClosesAndRestoreWritesTheValuesBack()
         Dim mbf As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".mbf")
+        File.WriteAllText(mbf, New RichTextBox With {.Text = String.Join(",", Enumerable.Repeat("5", 1024)) & ","}.Rtf)
         Using line As New LampLine("--state", LampLine.StateFile("2=11", "4=22", "2048=99", "2050=77"))
             Dim form = line.Connect("TabPage9")
             Dialogs.Answer("Save", mbf)
+            Dialogs.Answer("OK")
             form.Button59.PerformClick()
             Assert.True(form.IsDisposed)
             Assert.StartsWith("{\rtf", File.ReadAllText(mbf))
@@ -114,19 +116,18 @@ Public Class ServiceTests
     End Sub
 
     <Fact>
-    Public Sub DefaultsWriteTheTypedValuesThenNameAndCountdown()
-        Using line As New LampLine("--state", LampLine.StateFile("btname=old"))
+    Public Sub DefaultsWriteTheShippedImageThenNameAndCountdown()
+        Using line As New LampLine("--state", LampLine.StateFile("btname=old", "32=9", "2050=77"))
             Dim form = line.Connect("TabPage9")
+            Dim shipped As String = form.RichTextBox6.Text
             ' Empty pieces are dropped; fewer than 1025 values throw once they run out.
             form.RichTextBox6.Text = "5,,6,7,"
             Assert.Throws(Of IndexOutOfRangeException)(Sub() form.Button1.PerformClick())
             Assert.Equal({5, 6, 7, 0}, {2, 4, 6, 8}.Select(AddressOf line.Word))
             Assert.Equal("old", line.State("btname"))
-            Dim values = Enumerable.Range(0, 1025).Select(Function(k) k * 7 Mod 1000).ToArray()
-            form.RichTextBox6.Text = String.Join(",", values)
+            form.RichTextBox6.Text = shipped
             form.Button1.PerformClick()
-            Dim words = Memory(line)
-            Assert.Equal(values, Enumerable.Range(0, 1025).Select(Function(k) words(2 * k + 2)))
+            Assert.Equal({1, 0, 1439, 100, 100, 0, 0, 0}, {2, 32, 34, 36, 830, 832, 1000, 2050}.Select(AddressOf line.Word))
             Assert.NotEqual("old", line.State("btname"))
             Assert.StartsWith("Lamp default configuration successfully restored!Setting BT name, please wait..." & vbCr & "OK" & vbCr, form.RTB1.Text)
             Assert.EndsWith("Data saving in progress. Please wait..  0" & vbCr & "Done. Please restart your lamp and software.." & vbCr, form.RTB1.Text)

@@ -26,8 +26,9 @@ Public Class Dialogs
     End Function
 
     Private Shared Sub Poll_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles poll.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-            If Not f.Modal OrElse answers.Count = 0 Then Continue For
+        ' Only the topmost dialog answers: one that a dialog opens (overwrite?) waits above it.
+        Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(o) o.Modal)
+        If f IsNot Nothing AndAlso answers.Count > 0 Then
             Dim controls As Control() = AllControls(f).ToArray()
             Dim answer As String() = answers.Dequeue()
             If answer(1) IsNot Nothing Then
@@ -39,8 +40,9 @@ Public Class Dialogs
             End If
             Dim button As Button = controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer(0))
             If button Is Nothing Then Throw New InvalidOperationException("no button " & answer(0) & " on " & f.Text)
-            button.PerformClick()
-        Next
+            ' Clicked after this tick returns: Mono ticks no timer again while its handler runs.
+            f.BeginInvoke(New MethodInvoker(AddressOf button.PerformClick))
+        End If
         If answers.Count = 0 Then poll.Stop()
     End Sub
 End Class
