@@ -515,8 +515,9 @@ Partial Public Class Form1
             Try
 
 
-                ' Same append and cancel behaviour as the other export.
-                Dim sw As StreamWriter = File.AppendText(Save_File.FileName)
+                ' CreateText replaces an existing file; a cancelled dialog leaves FileName empty,
+                ' the open fails and the empty Catch drops it, so nothing is written.
+                Dim sw As StreamWriter = File.CreateText(Save_File.FileName)
                 sw.Write(RichTextBox1.Rtf)
                 sw.Flush()
                 sw.Close()

@@ -181,7 +181,9 @@ Public Class ParTableTests
             form.Find(Of Button)("Button55").PerformClick()
             Dim text As String = form.RichTextBox1.Text
             Assert.False(File.Exists(pss))
+            File.WriteAllText(pss, New RichTextBox With {.Text = "111,222,"}.Rtf)
             Dialogs.Answer("Save", pss)
+            Dialogs.Answer("OK")
             form.Find(Of Button)("Button55").PerformClick()
             Assert.Equal(text, form.RichTextBox1.Text)
             Assert.StartsWith("600,660,10,0,", text)
