@@ -211,7 +211,7 @@ Partial Public Class Form1
         Chart1.ChartAreas("ChartArea1").AxisX.MinorGrid.Interval = 180
         Chart1.ChartAreas("ChartArea1").AxisX.MajorGrid.Interval = 12 * 60
 
-        Chart1.ChartAreas("ChartArea1").AxisX.Name = " Day"
+        Chart1.ChartAreas("ChartArea1").AxisX.Title = " Day"
     End Sub
 
     Private Sub GroupBox1_Enter_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupBox1.Enter
@@ -405,7 +405,7 @@ Partial Public Class Form1
             Chart1.ChartAreas("ChartArea1").AxisX.MinorGrid.Interval = 180
             Chart1.ChartAreas("ChartArea1").AxisX.MajorGrid.Interval = 12 * 60
 
-            Chart1.ChartAreas("ChartArea1").AxisX.Name = " Day"
+            Chart1.ChartAreas("ChartArea1").AxisX.Title = " Day"
         End If
     End Sub
 
@@ -684,7 +684,7 @@ Partial Public Class Form1
         ' Here the division is passed as Double, so it is not rounded.
         Chart3.Series("spektrum").Points.AddXY(440, VTrackBar8.Value / 10)
         Chart3.Series("spektrum").Points.AddXY(450, VTrackBar8.Value)
-        Chart3.Series("spektrum").Points.AddXY(440, VTrackBar8.Value / 10)
+        Chart3.Series("spektrum").Points.AddXY(460, VTrackBar8.Value / 10)
 
         Chart3.Series("spektrum").Points.AddXY(465, VTrackBar7.Value)
         Chart3.Series("spektrum").Points.AddXY(475, VTrackBar10.Value)

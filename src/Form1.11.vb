@@ -321,11 +321,10 @@ Partial Public Class Form1
             Dim temp_text As String
             Dim myStream As New System.IO.FileStream(str_filename, IO.FileMode.Open, System.IO.FileAccess.Read)
             br = New System.IO.BinaryReader(myStream)
-            ' The whole image is held in output, which has 64001 slots, so the file plus its
-            ' padding must fit there.
+            ' The whole image is held in output, which has room for the file plus its padding.
             Dim oraclefile() As Byte = New Byte(0 To 64000) {}
             Dim a() As String = New String(0 To 512) {}
-            ReDim output(0 To 64000)
+            ReDim output(0 To br.BaseStream.Length + 128)
             Dim b() As Byte = New Byte(0 To 128) {}
 
             RTB1.Text = RTB1.Text & "Firmware image choosed. CRC calculating..." & Chr(&HD)
@@ -384,9 +383,10 @@ Partial Public Class Form1
             crc = 1
             chcrc = 1
             Do While (True)
-                ' Both counters move on only after an ACK, which sets ttest.
+                ' Both counters move on only after an ACK, which sets ttest. crc goes on from 255
+                ' to 0.
                 If ttest = 1 Then
-                    crc = crc + 1
+                    crc = (crc + 1) Mod 256
                     chcrc = chcrc + 1
                 End If
                 ' The SOH for packet 1 was already sent after the handshake, so here it goes out
@@ -451,10 +451,13 @@ Partial Public Class Form1
                 temp_byte = temp_byte
                 SerialPort1.Write(temp_byte, 0, 1) 'send crc
                 rec = 0
-                ' This waits, with no timeout of its own, for the lamp's reply to the packet.
-                Do
-                Loop Until SerialPort1.BytesToRead > 0
-                rowNo = SerialPort1.ReadByte
+                ' This waits for the lamp's reply to the packet no longer than ReadTimeout; no
+                ' reply by then counts as -1.
+                Try
+                    rowNo = SerialPort1.ReadByte
+                Catch ex As TimeoutException
+                    rowNo = -1
+                End Try
                 ' Only ACK (6) moves on to the next packet; any other reply leaves the loop, and
                 ' the upload stops with an error.
                 If rowNo = 6 Then

@@ -216,7 +216,7 @@ Partial Public Class Form1
         RTB1.Text = RTB1.Text & "Memory backup encoding. Please wait.." & vbCr
         RTB1.Refresh()
 
-        RichTextBox1.Clear()
+        RichTextBox5.Clear()
         VProgressBar1a.Minimum = 2
         VProgressBar1a.Maximum = 2048
         GroupBox26.Text = "Memory backup progress"
@@ -250,12 +250,14 @@ Partial Public Class Form1
             siw = IO.File.CreateText(saver.FileName)
             siw.Write(RichTextBox5.Rtf)
             siw.Flush()
-
+            siw.Close()
         Catch ex As Exception
-
+            ' A cancelled dialog or a file that cannot be written: the form stays open.
+            RTB1.Text = RTB1.Text & "Cancelled." & vbCr
+            Exit Sub
         End Try
 
-        ' The form closes whether or not the file was written.
+        ' The form closes once the file is written.
         Me.Close()
 
     End Sub
@@ -272,13 +274,15 @@ Partial Public Class Form1
         openfile.Title = "Open backup file"
         openfile.ShowDialog(Me)
         Try
-            openfile.OpenFile()
+            openfile.OpenFile().Close()
 
             sirk1a = IO.File.OpenText(openfile.FileName)
             RichTextBox5.Rtf = sirk1a.ReadToEnd()
-
+            sirk1a.Close()
         Catch ex As Exception
-
+            ' A cancelled dialog or a file that cannot be read: nothing is sent.
+            RTB1.Text = RTB1.Text & "Cancelled." & vbCr
+            Exit Sub
         End Try
         RichTextBox5.Update()
         currentline = RichTextBox5.Text
@@ -437,7 +441,7 @@ Partial Public Class Form1
         RTB1.Refresh()
 
 
-        RichTextBox1.Clear()
+        RichTextBox5.Clear()
         VProgressBar1a.Minimum = 2
         VProgressBar1a.Maximum = 1224
         GroupBox26.Text = "Export settings progress"
@@ -462,12 +466,13 @@ Partial Public Class Form1
         saver.Title = "Save settings file "
         saver.ShowDialog(Me)
         Try
-            siw = IO.File.AppendText(saver.FileName)
+            siw = IO.File.CreateText(saver.FileName)
             siw.Write(RichTextBox5.Rtf)
             siw.Flush()
-
+            siw.Close()
         Catch ex As Exception
-
+            RTB1.Text = RTB1.Text & "Cancelled." & vbCr
+            Exit Sub
         End Try
         Me.Close()
     End Sub
@@ -484,13 +489,15 @@ Partial Public Class Form1
         openfile.Title = "Open .bsf file"
         openfile.ShowDialog(Me)
         Try
-            openfile.OpenFile()
+            openfile.OpenFile().Close()
 
             sirk1a = IO.File.OpenText(openfile.FileName)
             RichTextBox5.Rtf = sirk1a.ReadToEnd()
-
+            sirk1a.Close()
         Catch ex As Exception
-
+            ' A cancelled dialog or a file that cannot be read: nothing is sent.
+            RTB1.Text = RTB1.Text & "Cancelled." & vbCr
+            Exit Sub
         End Try
         RichTextBox5.Update()
         currentline = RichTextBox5.Text

@@ -236,10 +236,8 @@ opnk:
         ' This reads one byte at a time until byte 26 arrives, and that terminator is stripped
         ' from rx. rx is cleared first, so it holds only this command's reply.
         Do Until sdata(0) = 26
-ef:
-            ' Read is called only once a byte is waiting, so ReadTimeout never fires here. The
-            ' wait lasts until the lamp sends something.
-            If SerialPort1.BytesToRead <= 0 Then GoTo ef
+            ' Read waits for the next byte no longer than ReadTimeout (10 s, set in connect); a
+            ' silent lamp then raises a TimeoutException, which goes to opk below.
             SerialPort1.Read(sdata, 0, 1)
             rx = rx & System.Text.Encoding.ASCII.GetString(sdata, 0, 1)
         Loop
@@ -454,7 +452,7 @@ opnk:
         '*POBRANIE STRUMIENIA W POSTACI TABLICY BAJTOW
         Dim myFileStream As New System.IO.FileStream(str_filename, IO.FileMode.Open, IO.FileAccess.Read)
         Dim binReader As New System.IO.BinaryReader(myFileStream)
-        Dim byteData(0 To 64000) As Byte, files(0 To 1024) As String, dataout(0 To 64000) As Byte
+        Dim byteData(0 To 64000) As Byte, files(0 To 1024) As String, dataout(0 To binReader.BaseStream.Length + 128) As Byte
         RTB1.Text = RTB1.Text & "Firmware image choosed. CRC calculating..." & vbCr
         RTB1.Refresh()
         '****WYZNACZENIE DLUGOSCI TABLICY ORAZ UZUPELNIENIE TABLICY DO  MOD 128
@@ -482,7 +480,7 @@ opnk:
         ' 128, which adds one whole block of 26s.
         resid = 128 - resid
         ' The loop runs to lendfile + resid inclusive, so it writes one byte past the padded end.
-        ' dataout holds indexes 0 to 64000, so the image plus its padding must fit there.
+        ' dataout holds the file length plus 129 bytes, room for that padding.
         For i = lendfile To lendfile + resid
             dataout(i) = 26
         Next
@@ -509,8 +507,12 @@ opnk:
             RTB1.Text = RTB1.Text & "Sending RESET request to communication port... " & SerialPort1.PortName & vbCr
             RTB1.Refresh()
             write("#100" & vbCr)
-            Do
-            Loop Until rx = "Resetting..."
+            ' Replies are read until the lamp says it resets. A lamp that stays silent makes write
+            ' close the port, and the upload stops there.
+            Do Until rx = "Resetting..." Or Not SerialPort1.IsOpen
+                write("")
+            Loop
+            If Not SerialPort1.IsOpen Then Exit Sub
             RTB1.Text = RTB1.Text & "Lamp resetted, firmware update in progress... Used file - " & str_filename & "  Please wait..." & vbCr
             RTB1.Refresh()
         Else
@@ -535,8 +537,9 @@ opnk:
         Do
             ' The counters advance only after the previous block got 6 (ASCII ACK). num_pack is 0
             ' on the first pass, so block 1 is sent without incrementing.
+            ' pPack1 is the block number byte, so it goes on from 255 to 0.
             If num_pack = 1 Then
-                pPack1 = pPack1 + 1
+                pPack1 = (pPack1 + 1) Mod 256
                 pPack2 = pPack2 + 1
             End If
             If pPack2 > 1 And pPack2 <= pakiet Then SerialPort1.Write(Chr(&H1))
@@ -599,8 +602,12 @@ opnk:
             Dim data3() As Byte = ssent3
             SerialPort1.Write(data3, 0, 1)
             crc1 = 0
-ck1:        If SerialPort1.BytesToRead <= 0 Then GoTo ck1
-            rcrc1 = SerialPort1.ReadByte
+            ' ReadByte waits no longer than ReadTimeout; no reply by then counts as -1.
+            Try
+                rcrc1 = SerialPort1.ReadByte
+            Catch ex As TimeoutException
+                rcrc1 = -1
+            End Try
             ' Any reply other than 6 leaves the loop and logs a CRC error with both counters and
             ' the byte received. The port is then closed and disposed.
             If rcrc1 = 6 Then num_pack = 1 Else Exit Do

@@ -336,8 +336,10 @@ Partial Public Class Form1
         RTB1.Text = ("Manual Override light test")
         statustx()
         write("#202" & Chr(13))
-        Do
-        Loop Until rx = "Resetting..."
+        ' Replies are read until the lamp says it resets; a silent lamp makes write close the port.
+        Do Until rx = "Resetting..." Or Not SerialPort1.IsOpen
+            write("")
+        Loop
 
     End Sub
 
@@ -402,7 +404,7 @@ Partial Public Class Form1
             ' and midday.
             Chart1.ChartAreas("ChartArea1").AxisX.MinorGrid.Interval = 180
             Chart1.ChartAreas("ChartArea1").AxisX.MajorGrid.Interval = 720
-            Chart1.ChartAreas("ChartArea1").AxisX.Name = " Day"
+            Chart1.ChartAreas("ChartArea1").AxisX.Title = " Day"
 
 
         End If
@@ -459,7 +461,7 @@ Partial Public Class Form1
             Chart1.ChartAreas("ChartArea1").AxisX.MajorGrid.Enabled = True
             Chart1.ChartAreas("ChartArea1").AxisX.MinorGrid.Interval = 180
             Chart1.ChartAreas("ChartArea1").AxisX.MajorGrid.Interval = 720
-            Chart1.ChartAreas("ChartArea1").AxisX.Name = " Day"
+            Chart1.ChartAreas("ChartArea1").AxisX.Title = " Day"
 
 
         End If
@@ -612,12 +614,13 @@ Partial Public Class Form1
 
         Try
             ' The box is saved as RTF, not plain text, and Button20 loads it back through the Rtf
-            ' property, so both sides must keep that format. AppendText adds to an existing file
-            ' instead of replacing it. A cancelled dialog leaves FileName empty, and the resulting
-            ' exception is caught without writing anything.
-            Dim writetoFile As StreamWriter = File.AppendText(saveFile.FileName)
+            ' property, so both sides must keep that format. CreateText replaces an existing file.
+            ' A cancelled dialog leaves FileName empty, and the resulting exception is caught
+            ' without writing anything.
+            Dim writetoFile As StreamWriter = File.CreateText(saveFile.FileName)
             writetoFile.Write(RichTextBox1.Rtf)
             writetoFile.Flush()
+            writetoFile.Close()
         Catch ex As Exception
         End Try
 
@@ -640,9 +643,10 @@ Partial Public Class Form1
         Try
             ' If the dialog was cancelled or the file cannot be read, the exception is caught and
             ' RichTextBox1 stays cleared.
-            openFile.OpenFile()
+            openFile.OpenFile().Close()
             readfromfile = File.OpenText(openFile.FileName)
             RichTextBox1.Rtf = readfromfile.ReadToEnd
+            readfromfile.Close()
         Catch ex As Exception
         End Try
         RichTextBox1.Update()

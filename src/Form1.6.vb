@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button27_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim intlocation As Integer
-        Dim hexlocation As Byte
+        Dim hexlocation As Integer
         Dim MyStringResult As Integer
         Dim code As String
         Dim StripFromLeft As String = RichTextBox1.Text
@@ -35,7 +35,6 @@ Partial Public Class Form1
         intlocation = 0
         VProgressBar1.Maximum = Words.Length - 1
         VProgressBar1.Minimum = 0
-        ' The counter is a Byte, so at most 256 values can be sent, at addresses 32 to 542.
         For hexlocation = 0 To Words.Length - 1
             VProgressBar1.Value = hexlocation
             VProgressBar1.Update()
@@ -436,7 +435,7 @@ Partial Public Class Form1
             ' A minor grid line every 180 minutes (3 h) and a major one every 720 minutes (12 h).
             Chart1.ChartAreas("ChartArea1").AxisX.MinorGrid.Interval = 180
             Chart1.ChartAreas("ChartArea1").AxisX.MajorGrid.Interval = 720
-            Chart1.ChartAreas("ChartArea1").AxisX.Name = " Day"
+            Chart1.ChartAreas("ChartArea1").AxisX.Title = " Day"
         End If
     End Sub
 
@@ -733,6 +732,8 @@ Err_Handler:
             End If
             Label14.Update()
         End If
+        ' The switch takes part in the spectrum, so the chart is redrawn as VTrackBar5 draws it.
+        VTrackBar5_ValueChanged(sender, e)
     End Sub
 
     ''' <summary>
@@ -750,5 +751,6 @@ Err_Handler:
             End If
             Label16.Update()
         End If
+        VTrackBar5_ValueChanged(sender, e)
     End Sub
 End Class

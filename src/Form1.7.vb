@@ -540,6 +540,8 @@ Partial Public Class Form1
             Label40.Update()
 
         End If
+        ' The switch takes part in the spectrum, so the chart is redrawn as VTrackBar5 draws it.
+        VTrackBar5_ValueChanged(sender, e)
 
     End Sub
 
@@ -561,6 +563,7 @@ Partial Public Class Form1
             Label43.Update()
 
         End If
+        VTrackBar5_ValueChanged(sender, e)
 
     End Sub
 
@@ -583,11 +586,12 @@ Partial Public Class Form1
         datei.ShowDialog(Me)
 
         Try
-            datei.OpenFile()
+            datei.OpenFile().Close()
             Dim datfil As StreamReader = File.OpenText(datei.FileName)
             ' The file content must be RTF. Assigning plain text to Rtf throws, and that is
             ' swallowed like any other error here.
             RichTextBox1.Rtf = datfil.ReadToEnd
+            datfil.Close()
         Catch ex As Exception
         End Try
 
@@ -629,8 +633,7 @@ Partial Public Class Form1
         ' With Maximum set to the last index, the bar reaches its end on the final entry.
         VProgressBar1.Minimum = 0
 
-        ' m is a Byte, so the list may hold at most 256 entries.
-        Dim m As Byte
+        Dim m As Integer
         For m = 0 To daten.Length - 1 Step 1
             VProgressBar1.Value = m
             VProgressBar1.Update()
@@ -638,8 +641,7 @@ Partial Public Class Form1
             wert = daten(m)
 
             ' Entry m goes to register 32 + 2 × m, so the first value goes to 32, the second to 34
-            ' and the sixth to 42. m * 2 is computed as Integer, so the address does not overflow
-            ' the Byte.
+            ' and the sixth to 42.
             off = m * 2
             off = off + 32
 

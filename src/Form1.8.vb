@@ -40,10 +40,9 @@ Partial Public Class Form1
         Save_File.ShowDialog(Me)
 
         Try
-            ' AppendText adds to an existing file, so saving over one puts a second RTF document
-            ' after the first. A cancelled dialog leaves FileName empty, the open fails, and the
-            ' empty Catch drops it, so nothing is written.
-            Dim sw As StreamWriter = File.AppendText(Save_File.FileName)
+            ' CreateText replaces an existing file. A cancelled dialog leaves FileName empty, the
+            ' open fails, and the empty Catch drops it, so nothing is written.
+            Dim sw As StreamWriter = File.CreateText(Save_File.FileName)
             sw.Write(RichTextBox1.Rtf)
             sw.Flush()
             sw.Close()
@@ -157,7 +156,7 @@ Partial Public Class Form1
         ' Sent only while the port is open. The raw track value, not the /2.5 figure, goes to the
         ' lamp.
         If SerialPort1.IsOpen = True Then
-            If CheckBox3.Enabled Then
+            If CheckBox3.Checked Then
                 write("#2" & Chr(13) & 950 & Chr(13) & VTrackBar19.Value & Chr(13))
             End If
 
@@ -169,7 +168,7 @@ Partial Public Class Form1
         NumericUpDown6.Value = count
 
         If SerialPort1.IsOpen = True Then
-            If CheckBox3.Enabled Then
+            If CheckBox3.Checked Then
                 write("#2" & Chr(13) & 952 & Chr(13) & VTrackBar14.Value & Chr(13))
             End If
 
@@ -183,7 +182,7 @@ Partial Public Class Form1
         NumericUpDown9.Value = count
 
         If SerialPort1.IsOpen = True Then
-            If CheckBox3.Enabled Then
+            If CheckBox3.Checked Then
                 write("#2" & Chr(13) & 956 & Chr(13) & VTrackBar13.Value & Chr(13))
             End If
 
@@ -197,7 +196,7 @@ Partial Public Class Form1
         NumericUpDown8.Value = count
 
         If SerialPort1.IsOpen = True Then
-            If CheckBox3.Enabled Then
+            If CheckBox3.Checked Then
                 write("#2" & Chr(13) & 954 & Chr(13) & VTrackBar11.Value & Chr(13))
             End If
 
@@ -211,7 +210,7 @@ Partial Public Class Form1
         NumericUpDown10.Value = count
 
         If SerialPort1.IsOpen = True Then
-            If CheckBox3.Enabled Then
+            If CheckBox3.Checked Then
                 write("#2" & Chr(13) & 958 & Chr(13) & VTrackBar17.Value & Chr(13))
             End If
 
@@ -225,7 +224,7 @@ Partial Public Class Form1
         NumericUpDown11.Value = count
 
         If SerialPort1.IsOpen = True Then
-            If CheckBox3.Enabled Then
+            If CheckBox3.Checked Then
                 write("#2" & Chr(13) & 960 & Chr(13) & VTrackBar12.Value & Chr(13))
             End If
 
@@ -239,7 +238,7 @@ Partial Public Class Form1
         NumericUpDown12.Value = count
 
         If SerialPort1.IsOpen = True Then
-            If CheckBox3.Enabled Then
+            If CheckBox3.Checked Then
                 write("#2" & Chr(13) & 964 & Chr(13) & VTrackBar18.Value & Chr(13))
             End If
 
@@ -255,7 +254,7 @@ Partial Public Class Form1
         NumericUpDown13.Value = count1 / 2.5
 
         If SerialPort1.IsOpen = True Then
-            If CheckBox3.Enabled Then
+            If CheckBox3.Checked Then
                 write("#2" & Chr(13) & 962 & Chr(13) & VTrackBar16.Value & Chr(13))
             End If
 
@@ -380,11 +379,11 @@ Partial Public Class Form1
             write("#215" & Chr(13))
         End If
 
-        ' Option Compare Text makes this comparison ignore case. The loop spins on the UI thread
-        ' and returns only once rx holds "Resetting..." in any casing, so rx must change elsewhere
-        ' for it to end.
-        Do
-        Loop While rx <> "Resetting..."
+        ' Option Compare Text makes this comparison ignore case. Replies are read until rx holds
+        ' "Resetting..." in any casing; a silent lamp makes write close the port.
+        Do While rx <> "Resetting..." And SerialPort1.IsOpen
+            write("")
+        Loop
 
     End Sub
 
@@ -403,9 +402,10 @@ Partial Public Class Form1
 
             ' A cancelled dialog makes this throw. The box stays cleared, yet the status lines
             ' below still run.
-            Open_File.OpenFile()
+            Open_File.OpenFile().Close()
             Dim sr As StreamReader = File.OpenText(Open_File.FileName)
             RichTextBox1.Rtf = sr.ReadToEnd
+            sr.Close()
         Catch ex As Exception
         End Try
 
@@ -619,9 +619,8 @@ Partial Public Class Form1
         VProgressBar1.Update()
 
         write("#1" & Chr(13) & "972" & Chr(13))
-        ' This converts rx without Val. A non-numeric reply raises an exception here, while the
-        ' later reads turn it into 0.
-        adj = (rx)
+        ' Val turns a non-numeric reply into 0, as in the later reads.
+        adj = (Val(rx))
         ' Readings from 65501 to 65535 are taken as small negatives, so 65535 becomes -1. Readings
         ' from 32768 to 65500 stay positive.
         If adj > 65500 Then adj = adj - 65536

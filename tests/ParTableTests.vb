@@ -105,21 +105,22 @@ Public Class ParTableTests
     End Sub
 
     <Fact>
-    Public Sub SlidersSetLevelsAndSendLiveValuesOnlyWhilePortIsOpen()
+    Public Sub SlidersSetLevelsAndSendLiveValuesOnlyWhilePortIsOpenAndLivePreviewOn()
         Using line As New LampLine()
             Dim form = line.OpenForm()
             form.Find(Of TrackBar)("VTrackBar19").Value = 125
             Assert.Equal(50D, form.Find(Of NumericUpDown)("NumericUpDown4").Value)
             form.Button2.PerformClick()
+            form.Find(Of TrackBar)("VTrackBar19").Value = 100
             Assert.DoesNotContain("#2 950", line.Log())
+
+            form.CheckBox3.Checked = True
+            Assert.Equal(1, line.Word(970))
             For k = 0 To 7
                 form.Find(Of TrackBar)(Sliders(k)).Value = 5 * (k + 1)
             Next
             Assert.Equal({2D, 4D, 6D, 8D, 10D, 12D, 14D, 16D}, Values(form, Levels))
             Assert.Equal({5, 10, 20, 15, 25, 30, 40, 35}, Enumerable.Range(0, 8).Select(Function(k) line.Word(950 + 2 * k)))
-
-            form.CheckBox3.Checked = True
-            Assert.Equal(1, line.Word(970))
             form.Find(Of Button)("Button99").PerformClick()
             Assert.Equal(0, line.Word(970))
             Assert.False(form.CheckBox3.Checked)
@@ -198,12 +199,15 @@ Public Class ParTableTests
             Dialogs.Answer("Open", pss)
             form.Button20.PerformClick()
             Assert.Equal(text, form.RichTextBox1.Text.TrimEnd())
+            ' Each open lets go of the file again, so it can be saved over.
+            File.Open(pss, FileMode.Open, FileAccess.ReadWrite).Close()
             Dialogs.Answer("Cancel")
             form.Find(Of Button)("Button54").PerformClick()
             Assert.Equal("", form.RichTextBox1.Text)
             Dialogs.Answer("Open", pss)
             form.Find(Of Button)("Button54").PerformClick()
             Assert.Equal(text, form.RichTextBox1.Text.TrimEnd())
+            File.Open(pss, FileMode.Open, FileAccess.ReadWrite).Close()
             Assert.True(form.VCheckBox7.Checked)
 
             form.RichTextBox1.Text = "700,,720,5,"

@@ -26,24 +26,24 @@ Public Class ServiceTests
         Dim image As String = Path.GetTempFileName(), padded As Byte() = Nothing
         Using line As New LampLine("--image", image, "--state", LampLine.StateFile("2=7"))
             Dim form = line.Connect("TabPage9")
-            ' Without the reset, 300 bytes: three blocks.
-            Dialogs.Answer("Open", Firmware(300, padded))
+            ' Without the reset, 32900 bytes: 258 blocks, numbered on from 255 to 0, 1 and 2.
+            Dialogs.Answer("Open", Firmware(32900, padded))
             form.VButton1.PerformClick()
             Assert.EndsWith("Saving configuration..." & vbCr & "Firmware updated" & vbCr, form.RTB1.Text)
             Assert.Equal(padded, File.ReadAllBytes(image))
-            Assert.Equal("3", line.State("upload_blocks"))
+            Assert.Equal("258", line.State("upload_blocks"))
             Assert.Equal(1, line.Word(2))
             Assert.DoesNotContain("#100", line.Log())
-            ' With the reset, 200 bytes: two blocks.
-            Dialogs.Answer("Open", Firmware(200, padded))
+            ' With the reset, 32800 bytes: 257 blocks.
+            Dialogs.Answer("Open", Firmware(32800, padded))
             form.Button25.PerformClick()
             Assert.EndsWith("Firmware updated" & vbCr, form.RTB1.Text)
             Assert.Contains("Lamp resetted, firmware update in progress...", form.RTB1.Text)
             Assert.Equal(padded, File.ReadAllBytes(image))
-            Assert.Equal("2", line.State("upload_blocks"))
+            Assert.Equal("257", line.State("upload_blocks"))
             Assert.Equal(1, line.Word(2))
             Dim log As String = line.Log()
-            Dim steps = {"#2 2 0 => OK", "#100 => Resetting...", "upload: block 1 ACK", "upload: block 2 ACK", "upload done: 2 blocks", "#2 2 1 => OK"}
+            Dim steps = {"#2 2 0 => OK", "#100 => Resetting...", "upload: block 1 ACK", "upload: block 2 ACK", "upload done: 257 blocks", "#2 2 1 => OK"}
             Dim at = steps.Select(Function(s) log.LastIndexOf(s)).ToArray()
             Assert.Equal(at.OrderBy(Function(i) i), at)
             Assert.DoesNotContain(-1, at)
@@ -56,7 +56,7 @@ Public Class ServiceTests
     End Sub
 
     <Fact>
-    Public Sub FirmwareBlockRefusedLogsCrcErrorAndClosesThePort()
+    Public Sub FirmwareBlockRefusedOrUnansweredOrResetRefusedStopsAndClosesThePort()
         Dim padded As Byte() = Nothing
         Using line As New LampLine("--nak-block", "2")
             Dim form = line.Connect("TabPage9")
@@ -65,6 +65,32 @@ Public Class ServiceTests
             Assert.EndsWith("2 2 21 CRC ERROR" & vbCr, form.RTB1.Text)
             Assert.False(form.SerialPort1.IsOpen)
             Assert.Equal("0", line.State("uploads"))
+        End Using
+        ' A lamp that falls silent after block 1: each upload waits the port's 10 s read timeout.
+        Using line As New LampLine("--mute-block", "2")
+            Dim form = line.Connect("TabPage9")
+            Dialogs.Answer("Open", Firmware(300, padded))
+            Assert.InRange(LampLine.Seconds(form, AddressOf form.VButton1.PerformClick), 5, 25)
+            Assert.EndsWith("2 2 -1 CRC ERROR" & vbCr, form.RTB1.Text)
+            Assert.False(form.SerialPort1.IsOpen)
+            form.Button2.PerformClick()
+            Dialogs.Answer("Open", Firmware(300, padded))
+            Assert.InRange(LampLine.Seconds(form, AddressOf form.Button25.PerformClick), 5, 25)
+            Assert.EndsWith("2 2 -1 CRC ERROR" & vbCr, form.RTB1.Text)
+            Assert.False(form.SerialPort1.IsOpen)
+            Assert.Equal("0", line.State("uploads"))
+        End Using
+        ' A lamp that answers the reset with anything else: no upload starts.
+        Using line As New LampLine("--answer", "#100=Busy")
+            Dim form = line.Connect("TabPage9")
+            Dialogs.Reset()
+            Dialogs.Answer("Open", Firmware(300, padded))
+            Dialogs.Answer("OK")
+            Assert.InRange(LampLine.Seconds(form, AddressOf form.Button25.PerformClick), 5, 25)
+            Assert.Equal("Connection attempt error.", Dialogs.Seen.Single())
+            Assert.DoesNotContain("Lamp resetted", form.RTB1.Text)
+            Assert.False(form.SerialPort1.IsOpen)
+            Assert.DoesNotContain("upload", line.Log())
         End Using
     End Sub
 
@@ -95,10 +121,17 @@ Public Class ServiceTests
         File.WriteAllText(mbf, New RichTextBox With {.Text = String.Join(",", Enumerable.Repeat("5", 1024)) & ","}.Rtf)
         Using line As New LampLine("--state", LampLine.StateFile("2=11", "4=22", "2048=99", "2050=77"))
             Dim form = line.Connect("TabPage9")
+            ' A cancelled save keeps the form open; the next backup holds the values once.
+            Dialogs.Answer("Cancel")
+            form.Button59.PerformClick()
+            Assert.False(form.IsDisposed)
+            Assert.EndsWith("Cancelled." & vbCr, form.RTB1.Text)
             Dialogs.Answer("Save", mbf)
             Dialogs.Answer("OK")
             form.Button59.PerformClick()
             Assert.True(form.IsDisposed)
+            ' The backup lets go of the file it saved.
+            File.Open(mbf, FileMode.Open, FileAccess.ReadWrite).Close()
             Assert.StartsWith("{\rtf", File.ReadAllText(mbf))
             Dim values = New RichTextBox With {.Rtf = File.ReadAllText(mbf)}.Text.Split(","c)
             Assert.Equal(1025, values.Length)
@@ -107,11 +140,17 @@ Public Class ServiceTests
         End Using
         Using line As New LampLine("--state", LampLine.StateFile("2050=77"))
             Dim form = line.Connect("TabPage9")
+            Dialogs.Answer("Cancel")
+            form.Button78.PerformClick()
+            Assert.EndsWith("Cancelled." & vbCr, form.RTB1.Text)
+            Assert.DoesNotContain("#2 ", line.Log())
             Dialogs.Answer("Open", mbf)
             form.Button78.PerformClick()
             Assert.Equal("Lamp configuration successfully restored!", form.RTB1.Text)
             Assert.Equal({11, 22, 0, 99, 77}, {2, 4, 6, 2048, 2050}.Select(AddressOf line.Word))
             Assert.Equal(1024, Count(line.Log(), "#2 "))
+            ' The restore lets go of the file it read.
+            File.Open(mbf, FileMode.Open, FileAccess.ReadWrite).Close()
         End Using
     End Sub
 

@@ -67,6 +67,16 @@ Public Class SettingsTests
             form.Button50.PerformClick()
             Assert.Equal(3, line.Word(930))
         End Using
+        ' A lamp that answers the light test with anything else: after the 10 s read timeout the
+        ' program reports the error and closes the port.
+        Using line As New LampLine("--answer", "#202=Busy")
+            Dim form = line.Connect("TabPage2")
+            Dialogs.Reset()
+            Dialogs.Answer("OK")
+            Assert.InRange(LampLine.Seconds(form, AddressOf form.Button12.PerformClick), 5, 25)
+            Assert.Equal("Connection attempt error.", Dialogs.Seen.Single())
+            Assert.False(form.SerialPort1.IsOpen)
+        End Using
     End Sub
 
     <Fact>
@@ -96,6 +106,14 @@ Public Class SettingsTests
             For Each b In boxes : b.Value = 2 : Next
             form.Button58.PerformClick()
             Assert.Equal(values, boxes.Select(Function(b) b.Value).ToArray())
+        End Using
+        ' Empty replies read as 0.
+        Using line As New LampLine("--answer", "#1=")
+            Dim form = line.Connect("TabPage2")
+            Dim boxes = Enumerable.Range(1, 7).Select(Function(i) form.Find(Of vNumericUpDown)("VNumericUpDown" & i)).ToArray()
+            For Each b In boxes : b.Value = 2 : Next
+            form.Button58.PerformClick()
+            Assert.All(boxes, Sub(b) Assert.Equal(0D, b.Value))
         End Using
     End Sub
 
@@ -225,6 +243,10 @@ Public Class SettingsTests
             Assert.Equal(28, spectrum.Count)
             Assert.Equal({1.0, 37, 100, 66, 45}, {y(400), y(420), y(450), y(475), y(630)})
             Assert.Equal(110.0, form.Chart3.ChartAreas("ChartArea1").AxisY.Maximum)
+            ' The switches weigh in too: switch 8 On adds 1 at 450.
+            form.VTrackBar8.Value = 1
+            Assert.Equal(101.0, y(450))
+            form.VTrackBar8.Value = 0
 
             form.Button73.PerformClick()
             Assert.Equal({255, 255, 255, 255}, words.Select(Function(w) line.Word(w)).ToArray())

@@ -71,7 +71,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         End Property
 
         Public Property TitleFont As Font = ChartPainter.DefaultFont
-        Public Property Name As String = ""
         Public Property Enabled As AxisEnabled
         Public Property LineColor As Color = Color.Black
         Public ReadOnly Property LabelStyle As New LabelStyle()

@@ -34,6 +34,8 @@ Module Lamp
     Private LogPath, DumpPath, StatePath, ImagePath As String
     Private NakBlock As Integer = 0
     Private NakDone As Boolean = False          ' --nak-block acts once per run
+    Private MuteBlock As Integer = 0
+    Private ReadOnly Answers As New Dictionary(Of String, String)   ' --answer CMD=TEXT
     Private Quiet As Boolean = False
     Private Const IdleMs As Integer = 10000     ' silence that drops a half-received command or block
 
@@ -61,6 +63,8 @@ Module Lamp
   --log FILE         log file (truncated at start), one line per command/upload step
   --image FILE       write the received firmware image (padded, as sent) at EOT
   --nak-block N      answer NAK to upload block N (1-based), once per run (CRC ERROR branch)
+  --mute-block N     answer nothing to upload block N (the lamp falls silent)
+  --answer CMD=TEXT  reply TEXT to CMD instead of the usual reply (#100=Busy)
   --quiet            log to the --log file only, not stdout"
 
     Function Main(argv As String()) As Integer
@@ -84,6 +88,11 @@ Module Lamp
                     Case "--log" : LogPath = nextArg()
                     Case "--image" : ImagePath = nextArg()
                     Case "--nak-block" : NakBlock = Integer.Parse(nextArg(), CultureInfo.InvariantCulture)
+                    Case "--mute-block" : MuteBlock = Integer.Parse(nextArg(), CultureInfo.InvariantCulture)
+                    Case "--answer"
+                        Dim kv = nextArg().Split({"="c}, 2)
+                        If kv.Length < 2 Then Throw New ArgumentException("--answer needs CMD=TEXT")
+                        Answers(kv(0)) = kv(1)
                     Case "--quiet" : Quiet = True
                     Case Else
                         If a.StartsWith("--", StringComparison.Ordinal) OrElse port IsNot Nothing Then Throw New ArgumentException("unknown argument " & a)
@@ -173,7 +182,8 @@ Module Lamp
 
     ''' <summary>Applies a command to the state and returns the reply (without the 26).</summary>
     Private Function Answer(cmd As String, args As List(Of String)) As String
-        Dim reply As String
+        Dim reply As String = Nothing
+        If Answers.TryGetValue(cmd, reply) Then Return reply
         Select Case cmd
             Case "#1" : reply = Word(Number(args(0))).ToString(CultureInfo.InvariantCulture)
             Case "#2"
@@ -263,6 +273,7 @@ Module Lamp
                 blk(k) = CByte(c)
             Next
             handled += 1
+            If blocks + 1 = MuteBlock Then Log("upload: block " & MuteBlock & " not answered (--mute-block)") : Continue Do
             Dim sum = 0
             For k = 2 To 129 : sum += blk(k) : Next
             Dim num = CInt(blk(0)), cmpl = CInt(blk(1)), ck = CInt(blk(130))

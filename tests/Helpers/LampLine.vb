@@ -73,6 +73,19 @@ Public Class LampLine
         Return form
     End Function
 
+    ' The seconds a click takes. A click still running after 30 s hangs: a watchdog then sets rx
+    ' and closes the port, which ends the program's waits, so the test fails instead of hanging.
+    Public Shared Function Seconds(ByVal form As DrasaRex.Form1, ByVal click As Action) As Double
+        Dim watch = Stopwatch.StartNew()
+        Using watchdog As New Threading.Timer(Sub(state)
+                                                   form.rx = "Resetting..."
+                                                   form.SerialPort1.Close()
+                                               End Sub, Nothing, 30000, Threading.Timeout.Infinite)
+            click()
+        End Using
+        Return watch.Elapsed.TotalSeconds
+    End Function
+
     ' The stand-in's word at an address (0 when never written).
     Public Function Word(ByVal address As Integer) As Integer
         Dim v As String = State(address.ToString())
