@@ -269,8 +269,8 @@ Partial Public Class Form1
             Dim start_time As Integer = 60 * DateTimePicker6.Value.Hour + DateTimePicker6.Value.Minute
 
 
-            ' flag is never reset. The first row that starts at 00:00 or ends at 23:59 is skipped,
-            ' and so is every row after it.
+            ' flag is never reset. The first row that starts at 00:00 is skipped, and so is every
+            ' row after it or after the first row that ends at 23:59.
             If start_time = 0 Then
                 flag = 40
             End If
@@ -279,10 +279,6 @@ Partial Public Class Form1
             DateTimePicker7.Text = Mid(rowText, 14, 5)
             end_time = 60 * DateTimePicker7.Value.Hour + DateTimePicker7.Value.Minute
 
-
-            If end_time = 1439 Then
-                flag = 40
-            End If
 
             ' Row 0 and rows ending at 00:00 are never plotted. Only each row's end time becomes a
             ' point. Values pass through the NumericUpDowns, so a value outside their
@@ -349,6 +345,9 @@ Partial Public Class Form1
                 i = end_time
 
 
+            End If
+            If end_time = 1439 Then
+                flag = 40
             End If
 
         Next

@@ -49,9 +49,6 @@ Partial Public Class Form1
                 End If
                 DateTimePicker15.Text = Mid$(st, 14, 5)
                 T2 = 60 * DateTimePicker15.Value.Hour + DateTimePicker15.Value.Minute
-                If T2 = 1439 Then
-                    da = 40
-                End If
 
                 If I > 0 And da < 40 And T2 > 0 Then
 
@@ -104,6 +101,9 @@ Partial Public Class Form1
                     End If
 
                     flag = T2
+                End If
+                If T2 = 1439 Then
+                    da = 40
                 End If
 
 
@@ -152,9 +152,6 @@ Partial Public Class Form1
                 End If
                 DateTimePicker15.Text = Mid$(st, 14, 5)
                 T2 = 60 * DateTimePicker15.Value.Hour + DateTimePicker15.Value.Minute
-                If T2 = 1439 Then
-                    da = 40
-                End If
 
                 If I > 0 And da < 40 And T2 > 0 Then
 
@@ -207,6 +204,9 @@ Partial Public Class Form1
                     End If
 
                     flag = T2
+                End If
+                If T2 = 1439 Then
+                    da = 40
                 End If
 
 
@@ -255,9 +255,6 @@ Partial Public Class Form1
                 End If
                 DateTimePicker15.Text = Mid$(st, 14, 5)
                 T2 = 60 * DateTimePicker15.Value.Hour + DateTimePicker15.Value.Minute
-                If T2 = 1439 Then
-                    da = 40
-                End If
 
                 If I > 0 And da < 40 And T2 > 0 Then
 
@@ -310,6 +307,9 @@ Partial Public Class Form1
                     End If
 
                     flag = T2
+                End If
+                If T2 = 1439 Then
+                    da = 40
                 End If
 
 
@@ -358,9 +358,6 @@ Partial Public Class Form1
                 End If
                 DateTimePicker15.Text = Mid$(st, 14, 5)
                 T2 = 60 * DateTimePicker15.Value.Hour + DateTimePicker15.Value.Minute
-                If T2 = 1439 Then
-                    da = 40
-                End If
 
                 If I > 0 And da < 40 And T2 > 0 Then
 
@@ -413,6 +410,9 @@ Partial Public Class Form1
                     End If
 
                     flag = T2
+                End If
+                If T2 = 1439 Then
+                    da = 40
                 End If
 
 
@@ -461,9 +461,6 @@ Partial Public Class Form1
                 End If
                 DateTimePicker15.Text = Mid$(st, 14, 5)
                 T2 = 60 * DateTimePicker15.Value.Hour + DateTimePicker15.Value.Minute
-                If T2 = 1439 Then
-                    da = 40
-                End If
 
                 If I > 0 And da < 40 And T2 > 0 Then
 
@@ -516,6 +513,9 @@ Partial Public Class Form1
                     End If
 
                     flag = T2
+                End If
+                If T2 = 1439 Then
+                    da = 40
                 End If
 
 

@@ -57,11 +57,10 @@ Partial Public Class Form1
                 ' X is the row's end time in minutes of the day; "06:30" gives 6*60+30 = 390 on
                 ' the 0-1440 axis.
                 wartoscdnia_g = 60 * DateTimePicker15.Value.Hour + DateTimePicker15.Value.Minute
-                If wartoscdnia_g = 1439 Then stop_zczytywania = 40
-                ' Row 0 is never plotted. Once a row starting at 00:00 or ending at 23:59 has been
-                ' read, stop_zczytywania stays at 40 for the rest of the loop, so that row and
-                ' every later one are skipped. The 23:59 row itself is not drawn, because the
-                ' latch is set before this test.
+                ' Row 0 is never plotted. Once a row starting at 00:00 has been read,
+                ' stop_zczytywania stays at 40 for the rest of the loop, so that row and every
+                ' later one are skipped. A row ending at 23:59 is still drawn, and sets the latch
+                ' for the rows after it.
                 If counter > 0 And stop_zczytywania < 40 And wartoscdnia_g > 0 Then
                     If CheckBox19.Checked = True Then
                         ' The field passes through the NumericUpDown before plotting, so it must
@@ -109,6 +108,7 @@ Partial Public Class Form1
                     End If
                     poprzednia = wartoscdnia_g
                 End If
+                If wartoscdnia_g = 1439 Then stop_zczytywania = 40
                 counter = counter + 1
             Loop While (counter < 39 + 1)
         End If
@@ -163,7 +163,6 @@ Partial Public Class Form1
                 If godzina1 = 0 Then stop_zczytywania = 40
                 DateTimePicker15.Text = Mid(string1, 14, 5)
                 wartoscdnia_g = 60 * DateTimePicker15.Value.Hour + DateTimePicker15.Value.Minute
-                If wartoscdnia_g = 1439 Then stop_zczytywania = 40
                 If counter > 0 And stop_zczytywania < 40 And wartoscdnia_g > 0 Then
                     If CheckBox19.Checked = True Then
                         NumericUpDown14.Value = Val(Mid(string1, 22, 3))
@@ -207,6 +206,7 @@ Partial Public Class Form1
                     End If
                     poprzednia = wartoscdnia_g
                 End If
+                If wartoscdnia_g = 1439 Then stop_zczytywania = 40
                 counter = counter + 1
             Loop While (counter < 39 + 1)
         End If

@@ -175,6 +175,8 @@ scros:
         convert_int_time(Val(rx))
         DateTimePicker27.Text = str_time
         DateTimePicker27.Update()
+        ' A reply that did not come closed the port in write; the tabs then stay locked.
+        If Not SerialPort1.IsOpen Then Exit Sub
         TabPage2.Enabled = True
         TabPage3.Enabled = True
         TabPage5.Enabled = True
@@ -245,8 +247,8 @@ opnk:
         TS3.Text = rx
         StatusStrip1.Refresh()
         Exit Sub
-' Any error closes the port and resets the buttons. Callers are not told of the failure, and rx
-' keeps whatever was read before it.
+' Any error closes the port and resets the buttons. Callers see the failure only as a closed
+' port, and rx keeps whatever was read before it.
 opk:
         Err.Clear()
         disconnect()

@@ -615,13 +615,14 @@ Partial Public Class Form1
         Try
             ' The box is saved as RTF, not plain text, and Button20 loads it back through the Rtf
             ' property, so both sides must keep that format. CreateText replaces an existing file.
-            ' A cancelled dialog leaves FileName empty, and the resulting exception is caught
-            ' without writing anything.
+            ' A cancelled dialog leaves FileName empty, and the resulting exception is caught and
+            ' logged without writing anything.
             Dim writetoFile As StreamWriter = File.CreateText(saveFile.FileName)
             writetoFile.Write(RichTextBox1.Rtf)
             writetoFile.Flush()
             writetoFile.Close()
         Catch ex As Exception
+            RTB1.Text = RTB1.Text & "Cancelled." & Chr(13)
         End Try
 
 
@@ -641,13 +642,14 @@ Partial Public Class Form1
         openFile.ShowDialog(Me)
 
         Try
-            ' If the dialog was cancelled or the file cannot be read, the exception is caught and
-            ' RichTextBox1 stays cleared.
+            ' If the dialog was cancelled or the file cannot be read, the exception is caught,
+            ' logged, and RichTextBox1 stays cleared.
             openFile.OpenFile().Close()
             readfromfile = File.OpenText(openFile.FileName)
             RichTextBox1.Rtf = readfromfile.ReadToEnd
             readfromfile.Close()
         Catch ex As Exception
+            RTB1.Text = RTB1.Text & "Cancelled." & Chr(13)
         End Try
         RichTextBox1.Update()
 

@@ -582,17 +582,18 @@ Partial Public Class Form1
         datei.Title = "Open PAR scenario file"
 
         ' The dialog result is not checked. On cancel, FileName is empty, the open below throws,
-        ' and the Catch swallows it.
+        ' and the Catch logs it.
         datei.ShowDialog(Me)
 
         Try
             datei.OpenFile().Close()
             Dim datfil As StreamReader = File.OpenText(datei.FileName)
             ' The file content must be RTF. Assigning plain text to Rtf throws, and that is
-            ' swallowed like any other error here.
+            ' logged like any other error here.
             RichTextBox1.Rtf = datfil.ReadToEnd
             datfil.Close()
         Catch ex As Exception
+            RTB1.Text = RTB1.Text & "Cancelled." & Chr(13)
         End Try
 
         RichTextBox1.Update()

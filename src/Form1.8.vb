@@ -41,13 +41,13 @@ Partial Public Class Form1
 
         Try
             ' CreateText replaces an existing file. A cancelled dialog leaves FileName empty, the
-            ' open fails, and the empty Catch drops it, so nothing is written.
+            ' open fails, and the Catch logs it, so nothing is written.
             Dim sw As StreamWriter = File.CreateText(Save_File.FileName)
             sw.Write(RichTextBox1.Rtf)
             sw.Flush()
             sw.Close()
         Catch ex As Exception
-
+            RTB1.Text = RTB1.Text & "Cancelled." & Chr(13)
         End Try
     End Sub
 
@@ -128,13 +128,13 @@ Partial Public Class Form1
 
         Label38.Text = 100
         VTrackBar2.Value = 100
-        Label23.Update()
-        VTrackBar5.Update()
+        Label38.Update()
+        VTrackBar2.Update()
 
         Label40.Text = 100
         VTrackBar7.Value = 1
-        Label23.Update()
-        VTrackBar5.Update()
+        Label40.Update()
+        VTrackBar7.Update()
 
         Label43.Text = 100
         VTrackBar8.Value = 1
@@ -143,8 +143,8 @@ Partial Public Class Form1
 
         Label37.Text = 100
         VTrackBar10.Value = 100
-        Label23.Update()
-        VTrackBar5.Update()
+        Label37.Update()
+        VTrackBar10.Update()
     End Sub
 
     Private Sub VTrackBar19_ValueChanged(sender As Object, e As EventArgs) Handles VTrackBar19.ValueChanged
@@ -400,13 +400,15 @@ Partial Public Class Form1
         Try
 
 
-            ' A cancelled dialog makes this throw. The box stays cleared, yet the status lines
-            ' below still run.
+            ' A cancelled dialog makes this throw. The box stays cleared and the status lines
+            ' below are skipped.
             Open_File.OpenFile().Close()
             Dim sr As StreamReader = File.OpenText(Open_File.FileName)
             RichTextBox1.Rtf = sr.ReadToEnd
             sr.Close()
         Catch ex As Exception
+            RTB1.Text = RTB1.Text & "Cancelled." & Chr(13)
+            Exit Sub
         End Try
 
         RichTextBox1.Update()
@@ -415,7 +417,7 @@ Partial Public Class Form1
 
 
         RTB1.Text = "PAR scenario loaded to temporary memory."
-        RTB1.Text = "Use 'Send scenario to lamp memory' button for sending program to lamp memory."
+        RTB1.Text = RTB1.Text & Chr(13) & "Use 'Send scenario to lamp memory' button for sending program to lamp memory."
 
     End Sub
 
@@ -516,15 +518,15 @@ Partial Public Class Form1
 
 
                 ' CreateText replaces an existing file; a cancelled dialog leaves FileName empty,
-                ' the open fails and the empty Catch drops it, so nothing is written.
+                ' the open fails and the Catch logs it, so nothing is written.
                 Dim sw As StreamWriter = File.CreateText(Save_File.FileName)
                 sw.Write(RichTextBox1.Rtf)
                 sw.Flush()
                 sw.Close()
+                RTB1.Text = RTB1.Text & "PAR scenario exported to file.." & Chr(13) & " Restart app before opening file.." & Chr(13)
             Catch ex As Exception
-
+                RTB1.Text = RTB1.Text & "Cancelled." & Chr(13)
             End Try
-            RTB1.Text = RTB1.Text & "PAR scenario exported to file.." & Chr(13) & " Restart app before opening file.." & Chr(13)
             VCheckBox7.Checked = False
             VCheckBox7.Update()
         End If
