@@ -302,30 +302,24 @@ Partial Public Class Form1
             RTB1.Text = RTB1.Text & "Cancelled." & Chr(&HD)
             RTB1.Refresh()
         Else
-            Dim rec As Integer
-            Dim nextfile As Integer
+            Dim checksum As Integer
+            Dim packet_end As Integer
             Dim br As System.IO.BinaryReader
 
             Dim output() As Byte
             Dim temp() As Byte
-            Dim one_byte() As Byte
-            Dim package_no As Integer
-            Dim rowNo As Object
+            Dim packet_start As Integer
+            Dim reply As Object
             Dim pointer, i As Integer
             Dim send_byte As Byte
             Dim packet_no As Integer
 
             Dim extrabytes, leftbytes As Integer
-            Dim pack_header() As Byte
             Dim temp_byte() As Byte
-            Dim temp_text As String
             Dim myStream As New System.IO.FileStream(str_filename, IO.FileMode.Open, System.IO.FileAccess.Read)
             br = New System.IO.BinaryReader(myStream)
             ' The whole image is held in output, which has room for the file plus its padding.
-            Dim oraclefile() As Byte = New Byte(0 To 64000) {}
-            Dim a() As String = New String(0 To 512) {}
             ReDim output(0 To br.BaseStream.Length + 128)
-            Dim b() As Byte = New Byte(0 To 128) {}
 
             RTB1.Text = RTB1.Text & "Firmware image choosed. CRC calculating..." & Chr(&HD)
             RTB1.Refresh()
@@ -361,10 +355,10 @@ Partial Public Class Form1
             VProgressBar1a.Minimum = 0
             VProgressBar1a.Maximum = pointer
 
-            Dim crc As Byte, chcrc As Integer, ttest As Byte
-            crc = 0
-            chcrc = 0
-            ttest = 1
+            Dim packet_byte As Byte, packet_index As Integer, acked As Byte
+            packet_byte = 0
+            packet_index = 0
+            acked = 1
             RTB1.Text = RTB1.Text & "Temporary memory preparing... " & Chr(&HD)
             RTB1.Refresh()
             ' "{" is written over and over, with no delay, until the lamp answers with anything.
@@ -376,28 +370,28 @@ Partial Public Class Form1
             Do
             Loop Until SerialPort1.ReadByte = &H15
             SerialPort1.Write(Chr(&H1))
-            ' crc is the one-byte packet number sent on the wire, starting at 1. chcrc counts
-            ' packets against packet_no. ttest stays 0 on the first pass so packet 1 is not
-            ' skipped.
-            ttest = 0
-            crc = 1
-            chcrc = 1
+            ' packet_byte is the one-byte packet number sent on the wire, starting at 1.
+            ' packet_index counts packets against packet_no. acked stays 0 on the first pass so
+            ' packet 1 is not skipped.
+            acked = 0
+            packet_byte = 1
+            packet_index = 1
             Do While (True)
-                ' Both counters move on only after an ACK, which sets ttest. crc goes on from 255
-                ' to 0.
-                If ttest = 1 Then
-                    crc = (crc + 1) Mod 256
-                    chcrc = chcrc + 1
+                ' Both counters move on only after an ACK, which sets acked. packet_byte goes on
+                ' from 255 to 0.
+                If acked = 1 Then
+                    packet_byte = (packet_byte + 1) Mod 256
+                    packet_index = packet_index + 1
                 End If
                 ' The SOH for packet 1 was already sent after the handshake, so here it goes out
                 ' only for packets 2 to packet_no.
-                If chcrc > 1 And chcrc <= packet_no Then
+                If packet_index > 1 And packet_index <= packet_no Then
                     SerialPort1.Write(Chr(&H1))
                 End If
                 ' Once every packet has been acknowledged, EOT (&H4) ends the transfer. After a
                 ' 5-second pause, value 1 is written to address 2; the emergency connect writes 0
                 ' there.
-                If chcrc > packet_no Then
+                If packet_index > packet_no Then
 
                     SerialPort1.Write(Chr(&H4))
                     RTB1.Text = RTB1.Text + "Saving configuration..." & Chr(&HD)
@@ -412,62 +406,56 @@ Partial Public Class Form1
                     Exit Sub
                 End If
                 temp_byte = New Byte(0 To 0) {}
-                temp_byte(0) = crc
-                pack_header = temp_byte
+                temp_byte(0) = packet_byte
                 ' Frame layout: SOH, packet number, 255 minus the packet number, 128 data bytes,
                 ' one-byte checksum.
-                SerialPort1.Write(pack_header, 0, 1) 'package number
-                nextfile = chcrc * 128
-                package_no = nextfile - 128
+                SerialPort1.Write(temp_byte, 0, 1) 'package number
+                packet_end = packet_index * 128
+                packet_start = packet_end - 128
                 ' The complement lets the receiver check the packet number; for packet 3 it is
                 ' 252.
-                send_byte = 255 - crc
+                send_byte = 255 - packet_byte
                 temp_byte = New Byte(0 To 0) {}
                 temp_byte(0) = send_byte
-                temp_byte = temp_byte
                 SerialPort1.Write(temp_byte, 0, 1) 'send complement
                 send_byte = 0
-                rec = 0
+                checksum = 0
 
                 ' Packet n carries bytes (n-1)*128 to n*128-1; packet 3 sends bytes 256 to 383.
-                For i = package_no To nextfile - 1
+                For i = packet_start To packet_end - 1
                     temp_byte = New Byte(0 To 0) {}
                     temp_byte(0) = output(i)
-                    one_byte = temp_byte
-                    SerialPort1.Write(one_byte, 0, 1)  'send byte
-                    rec = rec + output(i)
+                    SerialPort1.Write(temp_byte, 0, 1)  'send byte
+                    checksum = checksum + output(i)
                     VProgressBar1.Value = i
                     VProgressBar1.Update()
                     VProgressBar1a.Value = i
                     VProgressBar1a.Update()
                 Next
-                ' rec is the plain sum of the packet bytes, and temp(0) is its low byte, so the
-                ' checksum is the sum mod 256. For a sum of 1000 the byte sent is 232.
-                temp = BitConverter.GetBytes(rec)
-                temp_text = temp(0).ToString
-                rec = Val(temp_text)
+                ' checksum is the plain sum of the packet bytes, and temp(0) is its low byte, so the
+                ' byte sent is the sum mod 256. For a sum of 1000 the byte sent is 232.
+                temp = BitConverter.GetBytes(checksum)
                 temp_byte = New Byte(0 To 0) {}
-                temp_byte(0) = rec
-                temp_byte = temp_byte
+                temp_byte(0) = temp(0)
                 SerialPort1.Write(temp_byte, 0, 1) 'send crc
-                rec = 0
+                checksum = 0
                 ' This waits for the lamp's reply to the packet no longer than ReadTimeout; no
                 ' reply by then counts as -1.
                 Try
-                    rowNo = SerialPort1.ReadByte
+                    reply = SerialPort1.ReadByte
                 Catch ex As TimeoutException
-                    rowNo = -1
+                    reply = -1
                 End Try
                 ' Only ACK (6) moves on to the next packet; any other reply leaves the loop, and
                 ' the upload stops with an error.
-                If rowNo = 6 Then
-                    ttest = 1
+                If reply = 6 Then
+                    acked = 1
                 Else
                     Exit Do
                 End If
             Loop
             ' The packet number and count printed here show which packet was refused.
-            RTB1.Text = RTB1.Text & CStr(crc) & " " & CStr(chcrc) & " " & rowNo & " CRC ERROR" & Chr(&HD)
+            RTB1.Text = RTB1.Text & packet_byte & " " & packet_index & " " & reply & " CRC ERROR" & Chr(&HD)
             SerialPort1.Close()
             SerialPort1.Dispose()
         End If

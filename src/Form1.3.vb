@@ -454,11 +454,10 @@ opnk:
         '*POBRANIE STRUMIENIA W POSTACI TABLICY BAJTOW
         Dim myFileStream As New System.IO.FileStream(str_filename, IO.FileMode.Open, IO.FileAccess.Read)
         Dim binReader As New System.IO.BinaryReader(myFileStream)
-        Dim byteData(0 To 64000) As Byte, files(0 To 1024) As String, dataout(0 To binReader.BaseStream.Length + 128) As Byte
+        Dim dataout(0 To binReader.BaseStream.Length + 128) As Byte
         RTB1.Text = RTB1.Text & "Firmware image choosed. CRC calculating..." & vbCr
         RTB1.Refresh()
         '****WYZNACZENIE DLUGOSCI TABLICY ORAZ UZUPELNIENIE TABLICY DO  MOD 128
-        Dim dataout2(0 To 128) As Byte
         Dim pf As Long
         Dim i As Long
 
@@ -467,15 +466,15 @@ opnk:
         Next
         Dim lendfile As Long = pf
         binReader.Close()
-        Dim bliss As Long
+        Dim blocks As Long
         ' "/" yields a Double, and storing it in a Long rounds to nearest, so 200 bytes gives 2
         ' here rather than 1. The negative check below steps it back down.
-        bliss = lendfile / 128
+        blocks = lendfile / 128
         Dim resid As Long
-        resid = lendfile - bliss * 128
+        resid = lendfile - blocks * 128
         If resid < 0 Then
-            bliss = bliss - 1
-            resid = lendfile - bliss * 128
+            blocks = blocks - 1
+            resid = lendfile - blocks * 128
         End If
         ' The image is padded with byte 26 to a multiple of 128. For example, 300 bytes gives
         ' resid 44 and is padded by 84 to 384, so pakiet is 3. An exact multiple of 128 gets resid
@@ -493,10 +492,10 @@ opnk:
         VProgressBar1.Maximum = lendfile
         VProgressBar1a.Minimum = 0
         VProgressBar1a.Maximum = lendfile
-        Dim pPack1, pPack2, num_pack As Long
+        Dim pPack1, pPack2, acked As Long
         pPack1 = 0
         pPack2 = 0
-        num_pack = 1
+        acked = 1
         RTB1.Text = RTB1.Text & "Temporary memory preparing... " & vbCr
         RTB1.Refresh()
         If SerialPort1.IsOpen = True Then
@@ -532,15 +531,15 @@ opnk:
         ' The first block's 1 (ASCII SOH) is sent here. Later blocks send their own at the top of
         ' the loop, once pPack2 has moved past 1.
         SerialPort1.Write(Chr(&H1))
-        num_pack = 0
+        acked = 0
         pPack1 = 1
         pPack2 = 1
-        Dim rcrc1 As Object
+        Dim reply As Object
         Do
-            ' The counters advance only after the previous block got 6 (ASCII ACK). num_pack is 0
+            ' The counters advance only after the previous block got 6 (ASCII ACK). acked is 0
             ' on the first pass, so block 1 is sent without incrementing.
             ' pPack1 is the block number byte, so it goes on from 255 to 0.
-            If num_pack = 1 Then
+            If acked = 1 Then
                 pPack1 = (pPack1 + 1) Mod 256
                 pPack2 = pPack2 + 1
             End If
@@ -565,29 +564,23 @@ opnk:
             ' then one checksum byte. Block 1 starts with 1 and 254.
             Dim ssent1(0) As Byte
             ssent1(0) = pPack1
-            Dim data1() As Byte = ssent1
-            SerialPort1.Write(data1, 0, 1)
+            SerialPort1.Write(ssent1, 0, 1)
 
 
-            Dim idx3, idx, idx2 As Long
+            Dim idx, idx2 As Long
             idx2 = pPack2 * 128
             idx = idx2 - 128
-            idx3 = 255 - pPack1
             Dim ssent2(0) As Byte
-            ssent2(0) = idx3
-            Dim data2() As Byte = ssent2
-            SerialPort1.Write(data2, 0, 1)
+            ssent2(0) = 255 - pPack1
+            SerialPort1.Write(ssent2, 0, 1)
             Dim tmp_data() As Byte
-            Dim binval, crc1 As Long
-            Dim crchar As String
-            binval = 0
+            Dim crc1 As Long
             crc1 = 0
             For i = idx To idx2 - 1
                 Dim ssent(0) As Byte
                 ssent(0) = dataout(i)
-                Dim data() As Byte = ssent
-                SerialPort1.Write(data, 0, 1)
-                crc1 = crc1 + CLng(dataout(i))
+                SerialPort1.Write(ssent, 0, 1)
+                crc1 = crc1 + dataout(i)
                 VProgressBar1.Value = i
                 VProgressBar1.Update()
                 VProgressBar1a.Value = i
@@ -595,26 +588,23 @@ opnk:
             Next
 
             ' The checksum byte is the low byte of the 128-byte sum on a little-endian machine, so
-            ' a sum of 300 sends 44. The ToString and Val round trip returns the same value.
+            ' a sum of 300 sends 44.
             tmp_data = BitConverter.GetBytes(crc1)
-            crchar = tmp_data(0).ToString()
-            crc1 = Val(crchar)
             Dim ssent3(0) As Byte
-            ssent3(0) = crc1
-            Dim data3() As Byte = ssent3
-            SerialPort1.Write(data3, 0, 1)
+            ssent3(0) = tmp_data(0)
+            SerialPort1.Write(ssent3, 0, 1)
             crc1 = 0
             ' ReadByte waits no longer than ReadTimeout; no reply by then counts as -1.
             Try
-                rcrc1 = SerialPort1.ReadByte
+                reply = SerialPort1.ReadByte
             Catch ex As TimeoutException
-                rcrc1 = -1
+                reply = -1
             End Try
             ' Any reply other than 6 leaves the loop and logs a CRC error with both counters and
             ' the byte received. The port is then closed and disposed.
-            If rcrc1 = 6 Then num_pack = 1 Else Exit Do
+            If reply = 6 Then acked = 1 Else Exit Do
         Loop
-        RTB1.Text = RTB1.Text & pPack1 & " " & pPack2 & " " & rcrc1 & " CRC ERROR" & vbCr
+        RTB1.Text = RTB1.Text & pPack1 & " " & pPack2 & " " & reply & " CRC ERROR" & vbCr
         SerialPort1.Close()
         SerialPort1.Dispose()
     End Sub
