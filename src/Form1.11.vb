@@ -501,7 +501,7 @@ Partial Public Class Form1
         End If
         ' The schedule chart is redrawn only while CheckBox8 is checked.
         If CheckBox8.Checked = True Then
-            Dim i1, i2, i3, i4, i5, i6, i7, i8 As Integer
+            Dim start_time, start_time2, start_hour, start_hour2, end_hour2, end_time, end_time2, end_hour As Integer
             Chart1.Series.Item("T5").Points.Clear()
             Chart1.Series.Item("T5_2").Points.Clear()
             Chart1.Series.Item("T5_3").Points.Clear()
@@ -509,49 +509,49 @@ Partial Public Class Form1
             ' Picker pairs (on, off): 8/9 feed T5, 12/13 feed T5_3, 24/25 feed T5_2, and 26/27
             ' feed T5_4.
             convert_time_int(DateTimePicker8.Text)
-            i1 = int_time
+            start_time = int_time
             convert_time_int(DateTimePicker9.Text)
-            i6 = int_time
+            end_time = int_time
             convert_time_int(DateTimePicker12.Text)
-            i2 = int_time
+            start_time2 = int_time
             convert_time_int(DateTimePicker13.Text)
-            i7 = int_time
+            end_time2 = int_time
             convert_time_int(DateTimePicker24.Text)
-            i3 = int_time
+            start_hour = int_time
             convert_time_int(DateTimePicker25.Text)
-            i8 = int_time
+            end_hour = int_time
             convert_time_int(DateTimePicker26.Text)
-            i4 = int_time
+            start_hour2 = int_time
             convert_time_int(DateTimePicker27.Text)
-            i5 = int_time
+            end_hour2 = int_time
             ' Each series is a square pulse: 0 until the on time, 100 until the off time, then 0
             ' until x = 1440, one day in minutes.
             Chart1.Series.Item("T5").Points.AddXY(0, 0)
-            Chart1.Series.Item("T5").Points.AddXY(i1, 0)
-            Chart1.Series.Item("T5").Points.AddXY(i1, 100)
-            Chart1.Series.Item("T5").Points.AddXY(i6, 100)
-            Chart1.Series.Item("T5").Points.AddXY(i6, 0)
+            Chart1.Series.Item("T5").Points.AddXY(start_time, 0)
+            Chart1.Series.Item("T5").Points.AddXY(start_time, 100)
+            Chart1.Series.Item("T5").Points.AddXY(end_time, 100)
+            Chart1.Series.Item("T5").Points.AddXY(end_time, 0)
             Chart1.Series.Item("T5").Points.AddXY(1440, 0)
 
             Chart1.Series.Item("T5_3").Points.AddXY(0, 0)
-            Chart1.Series.Item("T5_3").Points.AddXY(i2, 0)
-            Chart1.Series.Item("T5_3").Points.AddXY(i2, 100)
-            Chart1.Series.Item("T5_3").Points.AddXY(i7, 100)
-            Chart1.Series.Item("T5_3").Points.AddXY(i7, 0)
+            Chart1.Series.Item("T5_3").Points.AddXY(start_time2, 0)
+            Chart1.Series.Item("T5_3").Points.AddXY(start_time2, 100)
+            Chart1.Series.Item("T5_3").Points.AddXY(end_time2, 100)
+            Chart1.Series.Item("T5_3").Points.AddXY(end_time2, 0)
             Chart1.Series.Item("T5_3").Points.AddXY(1440, 0)
 
             Chart1.Series.Item("T5_2").Points.AddXY(0, 0)
-            Chart1.Series.Item("T5_2").Points.AddXY(i3, 0)
-            Chart1.Series.Item("T5_2").Points.AddXY(i3, 100)
-            Chart1.Series.Item("T5_2").Points.AddXY(i8, 100)
-            Chart1.Series.Item("T5_2").Points.AddXY(i8, 0)
+            Chart1.Series.Item("T5_2").Points.AddXY(start_hour, 0)
+            Chart1.Series.Item("T5_2").Points.AddXY(start_hour, 100)
+            Chart1.Series.Item("T5_2").Points.AddXY(end_hour, 100)
+            Chart1.Series.Item("T5_2").Points.AddXY(end_hour, 0)
             Chart1.Series.Item("T5_2").Points.AddXY(1440, 0)
 
             Chart1.Series.Item("T5_4").Points.AddXY(0, 0)
-            Chart1.Series.Item("T5_4").Points.AddXY(i4, 0)
-            Chart1.Series.Item("T5_4").Points.AddXY(i4, 100)
-            Chart1.Series.Item("T5_4").Points.AddXY(i5, 100)
-            Chart1.Series.Item("T5_4").Points.AddXY(i5, 0)
+            Chart1.Series.Item("T5_4").Points.AddXY(start_hour2, 0)
+            Chart1.Series.Item("T5_4").Points.AddXY(start_hour2, 100)
+            Chart1.Series.Item("T5_4").Points.AddXY(end_hour2, 100)
+            Chart1.Series.Item("T5_4").Points.AddXY(end_hour2, 0)
             Chart1.Series.Item("T5_4").Points.AddXY(1440, 0)
             Chart1.Series.Item("T5").ChartType = DataVisualization.Charting.SeriesChartType.Line
             Chart1.Series.Item("T5_2").ChartType = DataVisualization.Charting.SeriesChartType.Line

@@ -6,9 +6,9 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub CheckBox25_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox25.CheckedChanged
-        Dim colmx As Integer
-        Dim colmx3 As Integer
-        Dim colmx8 As Integer
+        Dim green As Integer
+        Dim blue3 As Integer
+        Dim red As Integer
         Dim counter As Byte
         Dim poprzednia As Integer
         Dim orange As Integer
@@ -18,7 +18,7 @@ Partial Public Class Form1
         Dim stop_zczytywania As Byte
         Dim white As Integer
         Dim blue1 As Integer
-        Dim suma As Integer
+        Dim blue2 As Integer
         Dim uv As Integer
         If VCheckBox7.Checked = True Then
             Chart5.Series("white").Points.Clear()
@@ -78,13 +78,13 @@ Partial Public Class Form1
                     End If
                     If CheckBox21.Checked = True Then
                         NumericUpDown16.Value = Val(Mid(string1, 34, 3))
-                        suma = NumericUpDown16.Value
-                        Chart5.Series("blue2").Points.AddXY(wartoscdnia_g, suma)
+                        blue2 = NumericUpDown16.Value
+                        Chart5.Series("blue2").Points.AddXY(wartoscdnia_g, blue2)
                     End If
                     If CheckBox22.Checked = True Then
                         NumericUpDown17.Value = Val(Mid(string1, 40, 3))
-                        colmx3 = NumericUpDown17.Value
-                        Chart5.Series("blue3").Points.AddXY(wartoscdnia_g, colmx3)
+                        blue3 = NumericUpDown17.Value
+                        Chart5.Series("blue3").Points.AddXY(wartoscdnia_g, blue3)
                     End If
                     If CheckBox23.Checked = True Then
                         NumericUpDown18.Value = Val(Mid(string1, 46, 3))
@@ -98,13 +98,13 @@ Partial Public Class Form1
                     End If
                     If CheckBox26.Checked = True Then
                         NumericUpDown20.Value = Val(Mid(string1, 58, 3))
-                        colmx = NumericUpDown20.Value
-                        Chart5.Series("green").Points.AddXY(wartoscdnia_g, colmx)
+                        green = NumericUpDown20.Value
+                        Chart5.Series("green").Points.AddXY(wartoscdnia_g, green)
                     End If
                     If CheckBox25.Checked = True Then
                         NumericUpDown21.Value = Val(Strings.Right(string1, 4))
-                        colmx8 = NumericUpDown21.Value
-                        Chart5.Series("red").Points.AddXY(wartoscdnia_g, colmx8)
+                        red = NumericUpDown21.Value
+                        Chart5.Series("red").Points.AddXY(wartoscdnia_g, red)
                     End If
                     poprzednia = wartoscdnia_g
                 End If
@@ -118,9 +118,9 @@ Partial Public Class Form1
     ''' identically, so change them together.
     ''' </summary>
     Private Sub CheckBox26_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox26.CheckedChanged
-        Dim colmx As Integer
-        Dim colmx3 As Integer
-        Dim colmx8 As Integer
+        Dim green As Integer
+        Dim blue3 As Integer
+        Dim red As Integer
         Dim counter As Byte
         Dim poprzednia As Integer
         Dim orange As Integer
@@ -130,7 +130,7 @@ Partial Public Class Form1
         Dim stop_zczytywania As Byte
         Dim white As Integer
         Dim blue1 As Integer
-        Dim suma As Integer
+        Dim blue2 As Integer
         Dim uv As Integer
         If VCheckBox7.Checked = True Then
             Chart5.Series("white").Points.Clear()
@@ -176,13 +176,13 @@ Partial Public Class Form1
                     End If
                     If CheckBox21.Checked = True Then
                         NumericUpDown16.Value = Val(Mid(string1, 34, 3))
-                        suma = NumericUpDown16.Value
-                        Chart5.Series("blue2").Points.AddXY(wartoscdnia_g, suma)
+                        blue2 = NumericUpDown16.Value
+                        Chart5.Series("blue2").Points.AddXY(wartoscdnia_g, blue2)
                     End If
                     If CheckBox22.Checked = True Then
                         NumericUpDown17.Value = Val(Mid(string1, 40, 3))
-                        colmx3 = NumericUpDown17.Value
-                        Chart5.Series("blue3").Points.AddXY(wartoscdnia_g, colmx3)
+                        blue3 = NumericUpDown17.Value
+                        Chart5.Series("blue3").Points.AddXY(wartoscdnia_g, blue3)
                     End If
                     If CheckBox23.Checked = True Then
                         NumericUpDown18.Value = Val(Mid(string1, 46, 3))
@@ -196,13 +196,13 @@ Partial Public Class Form1
                     End If
                     If CheckBox26.Checked = True Then
                         NumericUpDown20.Value = Val(Mid(string1, 58, 3))
-                        colmx = NumericUpDown20.Value
-                        Chart5.Series("green").Points.AddXY(wartoscdnia_g, colmx)
+                        green = NumericUpDown20.Value
+                        Chart5.Series("green").Points.AddXY(wartoscdnia_g, green)
                     End If
                     If CheckBox25.Checked = True Then
                         NumericUpDown21.Value = Val(Strings.Right(string1, 4))
-                        colmx8 = NumericUpDown21.Value
-                        Chart5.Series("red").Points.AddXY(wartoscdnia_g, colmx8)
+                        red = NumericUpDown21.Value
+                        Chart5.Series("red").Points.AddXY(wartoscdnia_g, red)
                     End If
                     poprzednia = wartoscdnia_g
                 End If
@@ -220,25 +220,25 @@ Partial Public Class Form1
         VProgressBar1a.Minimum = 2
         VProgressBar1a.Maximum = 2048
         GroupBox26.Text = "Memory backup progress"
-        Dim query_km1 As Integer
-        query_km1 = 2
+        Dim address As Integer
+        address = 2
         ' Reads the even addresses 2, 4, ... 2048, which is 1024 requests in all. Reading rx
         ' straight after write relies on write having left the lamp's reply in rx before it
         ' returns.
         Do
-            VProgressBar1a.Value = query_km1
+            VProgressBar1a.Value = address
             VProgressBar1a.Refresh()
-            write("#1" & Chr(13) & query_km1 & Chr(13))
+            write("#1" & Chr(13) & address & Chr(13))
             ' Each reply gets a trailing comma. The restore splits on commas and drops empty
             ' pieces, so an empty reply disappears and every later value shifts to a lower
             ' address.
             RichTextBox5.Text = RichTextBox5.Text & rx & ","
-            query_km1 = query_km1 + 2
-        Loop While (query_km1 < 2048 + 1)
+            address = address + 2
+        Loop While (address < 2048 + 1)
         RTB1.Text = RTB1.Text & "Memory backup is finished.." & vbCr & "After file export application will shutdown - please start it again" & vbCr & " Preparing for file export.." & vbCr
         RTB1.Refresh()
         Dim saver As New SaveFileDialog
-        Dim siw As IO.StreamWriter
+        Dim writer As IO.StreamWriter
 
         saver.Filter = "DrasaRex Script [*.mbf*]|*.mbf|All Files [*.*]|*.*"
         saver.CheckPathExists = True
@@ -247,10 +247,10 @@ Partial Public Class Form1
         Try
             ' File.CreateText replaces an existing file. RTF markup is written, not plain text, so
             ' the restore must load it back through a RichTextBox's Rtf property.
-            siw = IO.File.CreateText(saver.FileName)
-            siw.Write(RichTextBox5.Rtf)
-            siw.Flush()
-            siw.Close()
+            writer = IO.File.CreateText(saver.FileName)
+            writer.Write(RichTextBox5.Rtf)
+            writer.Flush()
+            writer.Close()
         Catch ex As Exception
             ' A cancelled dialog or a file that cannot be written: the form stays open.
             RTB1.Text = RTB1.Text & "Cancelled." & vbCr
@@ -263,10 +263,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button78_Click(sender As Object, e As EventArgs) Handles Button78.Click
-        Dim new_counter As Integer
+        Dim address As Integer
         Dim openfile As New OpenFileDialog
         RichTextBox5.Clear()
-        Dim sirk1a As IO.StreamReader
+        Dim reader As IO.StreamReader
         Dim currentline As String
         Dim temp As String
         openfile.Filter = "DrasaRex Script [*.mbf*]|*.mbf|All Files [*.*]|*.*"
@@ -276,9 +276,9 @@ Partial Public Class Form1
         Try
             openfile.OpenFile().Close()
 
-            sirk1a = IO.File.OpenText(openfile.FileName)
-            RichTextBox5.Rtf = sirk1a.ReadToEnd()
-            sirk1a.Close()
+            reader = IO.File.OpenText(openfile.FileName)
+            RichTextBox5.Rtf = reader.ReadToEnd()
+            reader.Close()
         Catch ex As Exception
             ' A cancelled dialog or a file that cannot be read: nothing is sent.
             RTB1.Text = RTB1.Text & "Cancelled." & vbCr
@@ -303,7 +303,7 @@ Partial Public Class Form1
             End If
         Next
         ReDim Preserve values(nowy_counter)
-        new_counter = 0
+        address = 0
         VProgressBar1a.Maximum = 1024
         VProgressBar1a.Minimum = 0
         For line_counter = 0 To 1023
@@ -312,9 +312,9 @@ Partial Public Class Form1
             currentline = values(line_counter)
             ' Entry i goes to address 2*i+2, the inverse of the backup loop: index 0 goes to 2,
             ' index 1023 to 2048.
-            new_counter = line_counter * 2
-            new_counter = new_counter + 2
-            write("#2" & Chr(13) & new_counter & Chr(13) & currentline & Chr(13))
+            address = line_counter * 2
+            address = address + 2
+            write("#2" & Chr(13) & address & Chr(13) & currentline & Chr(13))
             RTB1.Text = "Sending backup file to lamp memory..." & vbCr
         Next
         RTB1.Text = "Lamp configuration successfully restored!"
@@ -445,31 +445,31 @@ Partial Public Class Form1
         VProgressBar1a.Minimum = 2
         VProgressBar1a.Maximum = 1224
         GroupBox26.Text = "Export settings progress"
-        Dim query_km1 As Integer
-        query_km1 = 2
+        Dim address As Integer
+        address = 2
         ' The settings export reads addresses 2 to 1024, which is 512 values, the lower half of
         ' the range the memory backup covers.
         Do
-            VProgressBar1a.Value = query_km1
+            VProgressBar1a.Value = address
             VProgressBar1a.Refresh()
-            write("#1" & Chr(13) & query_km1 & Chr(13))
+            write("#1" & Chr(13) & address & Chr(13))
             RichTextBox5.Text = RichTextBox5.Text & rx & ","
-            query_km1 = query_km1 + 2
-        Loop While (query_km1 < 1024 + 1)
+            address = address + 2
+        Loop While (address < 1024 + 1)
         RTB1.Text = RTB1.Text & "Export settings is finished.." & vbCr & "After file export application will shutdown - please start it again" & vbCr & " Preparing for file export.." & vbCr
         RTB1.Refresh()
         Dim saver As New SaveFileDialog
-        Dim siw As IO.StreamWriter
+        Dim writer As IO.StreamWriter
 
         saver.Filter = "Basic Settings File [*.bsf*]|*.bsf|All Files [*.*]|*.*"
         saver.CheckPathExists = True
         saver.Title = "Save settings file "
         saver.ShowDialog(Me)
         Try
-            siw = IO.File.CreateText(saver.FileName)
-            siw.Write(RichTextBox5.Rtf)
-            siw.Flush()
-            siw.Close()
+            writer = IO.File.CreateText(saver.FileName)
+            writer.Write(RichTextBox5.Rtf)
+            writer.Flush()
+            writer.Close()
         Catch ex As Exception
             RTB1.Text = RTB1.Text & "Cancelled." & vbCr
             Exit Sub
@@ -478,10 +478,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button77_Click(sender As Object, e As EventArgs)
-        Dim new_counter As Integer
+        Dim address As Integer
         Dim openfile As New OpenFileDialog
         RichTextBox5.Clear()
-        Dim sirk1a As IO.StreamReader
+        Dim reader As IO.StreamReader
         Dim currentline As String
         Dim temp As String
         openfile.Filter = "Basic Settings File [*.bsf*]|*.bsf|All Files [*.*]|*.*"
@@ -491,9 +491,9 @@ Partial Public Class Form1
         Try
             openfile.OpenFile().Close()
 
-            sirk1a = IO.File.OpenText(openfile.FileName)
-            RichTextBox5.Rtf = sirk1a.ReadToEnd()
-            sirk1a.Close()
+            reader = IO.File.OpenText(openfile.FileName)
+            RichTextBox5.Rtf = reader.ReadToEnd()
+            reader.Close()
         Catch ex As Exception
             ' A cancelled dialog or a file that cannot be read: nothing is sent.
             RTB1.Text = RTB1.Text & "Cancelled." & vbCr
@@ -515,7 +515,7 @@ Partial Public Class Form1
             End If
         Next
         ReDim Preserve values(nowy_counter)
-        new_counter = 0
+        address = 0
         VProgressBar1a.Maximum = 510
         VProgressBar1a.Minimum = 0
         ' Sends indexes 0 to 510, so the file must hold at least 511 non-empty values or
@@ -525,9 +525,9 @@ Partial Public Class Form1
             VProgressBar1a.Update()
             currentline = values(line_counter)
             ' Same address mapping as the memory restore: index 0 goes to 2, index 510 to 1022.
-            new_counter = line_counter * 2
-            new_counter = new_counter + 2
-            write("#2" & Chr(13) & new_counter & Chr(13) & currentline & Chr(13))
+            address = line_counter * 2
+            address = address + 2
+            write("#2" & Chr(13) & address & Chr(13) & currentline & Chr(13))
             RTB1.Text = "Sending settings file to lamp memory..." & vbCr
         Next
         RTB1.Text = "Lamp settings successfully imported!"

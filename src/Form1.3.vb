@@ -35,17 +35,17 @@ scros:
 
         Me.Text = My.Application.Info.Title & " " & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor
         Dim a As Byte
-        Dim dim1 As String
-        For Each dim1 In System.IO.Ports.SerialPort.GetPortNames
-            ComboBox1.Items.Add(dim1)
+        Dim item As String
+        For Each item In System.IO.Ports.SerialPort.GetPortNames
+            ComboBox1.Items.Add(item)
         Next
         ListBox1.Items.Clear()
 
         ' This adds forty default rows, each with its number, 00:00 to 23:59, and eight levels of
         ' 100.
         For a = 1 To 40
-            dim1 = Format(a, "00") & "   " & "00:00   23:59   " & Format(100, "000") & "   " & Format(100, "000") & "   " & Format(100, "000") & "   " & Format(100, "000") & "   " & Format(100, "000") & "   " & Format(100, "000") & "   " & Format(100, "000") & "   " & Format(100, "000")
-            ListBox1.Items.Add(dim1)
+            item = Format(a, "00") & "   " & "00:00   23:59   " & Format(100, "000") & "   " & Format(100, "000") & "   " & Format(100, "000") & "   " & Format(100, "000") & "   " & Format(100, "000") & "   " & Format(100, "000") & "   " & Format(100, "000") & "   " & Format(100, "000")
+            ListBox1.Items.Add(item)
         Next
 
         Dim myIniFile As New IniFile(My.Application.Info.DirectoryPath & "\MIREREX.ini")

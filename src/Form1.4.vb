@@ -120,7 +120,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        Dim finished, lp, addr As Integer
+        Dim value, lp, addr As Integer
         Dim s1 As String
         Dim k As Byte
         ' Address 948 is read first. A reply of 1 skips the table read and shows a message
@@ -143,49 +143,49 @@ Partial Public Class Form1
                 ' A read request is "#1", the address, each followed by CR. Each read assumes
                 ' write has left the lamp's reply in rx before it returns.
                 write("#1" & Chr(13) & addr & Chr(13))
-                finished = Val(rx)
+                value = Val(rx)
                 ' Times are stored on the lamp as minutes since midnight.
-                convert_int_time(finished)
+                convert_int_time(value)
                 DateTimePicker6.Text = str_time
                 addr = addr + 2
                 write("#1" & Chr(13) & addr & Chr(13))
-                finished = Val(rx)
-                convert_int_time(finished)
+                value = Val(rx)
+                convert_int_time(value)
                 DateTimePicker7.Text = str_time
                 addr = addr + 2
                 write("#1" & Chr(13) & addr & Chr(13))
-                finished = Val(rx)
-                NumericUpDown4.Value = finished
+                value = Val(rx)
+                NumericUpDown4.Value = value
                 addr = addr + 2
                 write("#1" & Chr(13) & addr & Chr(13))
-                finished = Val(rx)
-                NumericUpDown6.Value = finished
+                value = Val(rx)
+                NumericUpDown6.Value = value
                 addr = addr + 2
                 write("#1" & Chr(13) & addr & Chr(13))
-                finished = Val(rx)
-                NumericUpDown9.Value = finished
+                value = Val(rx)
+                NumericUpDown9.Value = value
 
                 addr = addr + 2
                 write("#1" & Chr(13) & addr & Chr(13))
-                finished = Val(rx)
-                NumericUpDown8.Value = finished
+                value = Val(rx)
+                NumericUpDown8.Value = value
 
                 addr = addr + 2
                 write("#1" & Chr(13) & addr & Chr(13))
-                finished = Val(rx)
-                NumericUpDown10.Value = finished
+                value = Val(rx)
+                NumericUpDown10.Value = value
                 addr = addr + 2
                 write("#1" & Chr(13) & addr & Chr(13))
-                finished = Val(rx)
-                NumericUpDown11.Value = finished
+                value = Val(rx)
+                NumericUpDown11.Value = value
                 addr = addr + 2
                 write("#1" & Chr(13) & addr & Chr(13))
-                finished = Val(rx)
-                NumericUpDown12.Value = finished
+                value = Val(rx)
+                NumericUpDown12.Value = value
                 addr = addr + 2
                 write("#1" & Chr(13) & addr & Chr(13))
-                finished = Val(rx)
-                NumericUpDown13.Value = finished
+                value = Val(rx)
+                NumericUpDown13.Value = value
 
                 ' The row is rebuilt in the same fixed-width layout that read_item parses.
                 s1 = Format((lp + 1), "00") & "   "

@@ -178,17 +178,17 @@ Partial Public Class Form1
         Dim i As Integer = 0
         VProgressBar1a.Maximum = 1024
         VProgressBar1a.Minimum = 0
-        Dim μ As Long = 0
+        Dim entry As Long = 0
         Do
-            VProgressBar1a.Value = CInt(μ)
+            VProgressBar1a.Value = CInt(entry)
             VProgressBar1a.Update()
             ' This needs at least 1025 non-empty entries in RichTextBox6, since indices 0 to 1024
             ' are read. Fewer entries throw here. With no entries the array has length zero and
             ' the first pass fails.
-            text = chars(CInt(μ))
-            ' Each entry goes to an even register. The register is 2μ + 2, so entry 0 goes to 2
-            ' and entry 1024 goes to 2050.
-            i = CInt(μ * 2)
+            text = chars(CInt(entry))
+            ' Each entry goes to an even register. The register is 2 * entry + 2, so entry 0 goes
+            ' to 2 and entry 1024 goes to 2050.
+            i = CInt(entry * 2)
             i = (i + 2)
             write("#2" & Chr(13) & i & Chr(13) & text & Chr(13))
             ' This assignment replaces the whole log on every pass instead of appending.
@@ -196,8 +196,8 @@ Partial Public Class Form1
             ' There are 1025 writes at 30 ms each, so the loop takes about 31 seconds of pauses
             ' before the name is set.
             pause(30)
-            μ = μ + 1
-        Loop Until μ > 1024
+            entry = entry + 1
+        Loop Until entry > 1024
 
         ' This assignment drops the earlier progress text, so the log restarts from this line.
         RTB1.Text = ("Lamp default configuration successfully restored!")
@@ -363,30 +363,30 @@ Partial Public Class Form1
             ' convert_time_int leaves its result in int_time. That value must be copied before the
             ' next call overwrites it.
             convert_time_int(DateTimePicker1.Text)
+            Dim sunrise_end As Integer
             Dim sunset As Integer
-            Dim sunset1 As Integer
-            Dim sunset2 As Integer
+            Dim sunset_end As Integer
             Dim sunrise As Integer
             sunrise = int_time
-            ' The value named sunset is the end of the morning ramp, sunrise plus NumericUpDown5.
+            ' sunrise_end is the end of the morning ramp, sunrise plus NumericUpDown5.
             ' For example, a sunrise of 480 and a ramp of 60 give full power at 540.
-            sunset = CInt(sunrise + NumericUpDown5.Value)
+            sunrise_end = CInt(sunrise + NumericUpDown5.Value)
             Label33.Text = CStr(sunrise)
             convert_time_int(DateTimePicker2.Text)
-            sunset1 = int_time
-            ' This is the evening ramp end, sunset1 plus the same ramp length.
-            sunset2 = CInt(sunset1 + NumericUpDown5.Value)
+            sunset = int_time
+            ' sunset_end is the evening ramp end, sunset plus the same ramp length.
+            sunset_end = CInt(sunset + NumericUpDown5.Value)
             ' Points are added in time order, because the line chart joins them in the order they
             ' were added. Together they form a trapezoid: zero, a ramp up to the NumericUpDown1
-            ' power, a hold until sunset1, a ramp down, then zero until 1440.
+            ' power, a hold until sunset, a ramp down, then zero until 1440.
             Chart1.Series("UART").Points.AddXY(0, 0)
             Chart1.Series("UART").Points.AddXY(sunrise, 0)
-            Label8.Text = CStr(sunset)
+            Label8.Text = CStr(sunrise_end)
 
+            Chart1.Series("UART").Points.AddXY(sunrise_end, CDbl(NumericUpDown1.Value))
             Chart1.Series("UART").Points.AddXY(sunset, CDbl(NumericUpDown1.Value))
-            Chart1.Series("UART").Points.AddXY(sunset1, CDbl(NumericUpDown1.Value))
-            Label9.Text = CStr(sunset2)
-            Chart1.Series("UART").Points.AddXY(sunset2, 0)
+            Label9.Text = CStr(sunset_end)
+            Chart1.Series("UART").Points.AddXY(sunset_end, 0)
             Chart1.Series("UART").Points.AddXY(1440, 0)
 
             Chart1.Series("UART").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Line
@@ -429,24 +429,24 @@ Partial Public Class Form1
             Chart1.Series("UART").Points.Clear()
 
             convert_time_int(DateTimePicker1.Text)
+            Dim sunrise_end As Integer
             Dim sunset As Integer
-            Dim sunset1 As Integer
-            Dim sunset2 As Integer
+            Dim sunset_end As Integer
             Dim sunrise As Integer
             sunrise = int_time
-            sunset = CInt(sunrise + NumericUpDown5.Value)
+            sunrise_end = CInt(sunrise + NumericUpDown5.Value)
             Label33.Text = CStr(sunrise)
             convert_time_int(DateTimePicker2.Text)
-            sunset1 = int_time
-            sunset2 = CInt(sunset1 + NumericUpDown5.Value)
+            sunset = int_time
+            sunset_end = CInt(sunset + NumericUpDown5.Value)
             Chart1.Series("UART").Points.AddXY(0, 0)
             Chart1.Series("UART").Points.AddXY(sunrise, 0)
-            Label8.Text = CStr(sunset)
+            Label8.Text = CStr(sunrise_end)
 
+            Chart1.Series("UART").Points.AddXY(sunrise_end, CDbl(NumericUpDown1.Value))
             Chart1.Series("UART").Points.AddXY(sunset, CDbl(NumericUpDown1.Value))
-            Chart1.Series("UART").Points.AddXY(sunset1, CDbl(NumericUpDown1.Value))
-            Label9.Text = CStr(sunset2)
-            Chart1.Series("UART").Points.AddXY(sunset2, 0)
+            Label9.Text = CStr(sunset_end)
+            Chart1.Series("UART").Points.AddXY(sunset_end, 0)
             Chart1.Series("UART").Points.AddXY(1440, 0)
 
             Chart1.Series("UART").ChartType = System.Windows.Forms.DataVisualization.Charting.SeriesChartType.Line

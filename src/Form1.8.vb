@@ -426,14 +426,12 @@ Partial Public Class Form1
     ''' address 948.
     ''' </summary>
     Private Sub Button53_Click(sender As Object, e As EventArgs) Handles Button53.Click
-        Dim STR As String
-        Dim align As Integer
-        Dim adr As Long
+        Dim address As Integer
+        Dim k As Long
         Dim Index As Integer
 
 
-        STR = (RichTextBox1.Text)
-        Dim out() As String = Split(STR, ",")
+        Dim out() As String = Split(RichTextBox1.Text, ",")
         Index = -1
         ' Compacts out in place and drops empty entries, such as the one after a trailing comma.
         ' "10,20," splits into three entries and two are kept.
@@ -448,24 +446,22 @@ Partial Public Class Form1
         ' With no entries Index stays -1 and out becomes empty. Nothing is sent, but 948 is still
         ' written with 0 below.
         ReDim Preserve out(Index)
-        align = 0
+        address = 0
 
 
         VProgressBar2.Maximum = out.Length - 1
         VProgressBar2.Minimum = 0
-        For adr = 0 To out.Length - 1 Step 1
+        For k = 0 To out.Length - 1 Step 1
 
-            VProgressBar2.Value = adr
+            VProgressBar2.Value = k
             VProgressBar2.Update()
-            Dim buff As String
-            buff = out(adr)
             ' Value k goes to address 32 + 2k. Index 0 goes to 32 and index 400 to 832, the same
             ' span the read loop walks.
-            align = adr * 2
-            align = align + 32
-            write("#2" & Chr(13) & align & Chr(13) & buff & Chr(13))
+            address = k * 2
+            address = address + 32
+            write("#2" & Chr(13) & address & Chr(13) & out(k) & Chr(13))
             RTB1.Text = "PAR scenario uploading process. Please wait..."
-        Next adr
+        Next k
 
         RTB1.Text = "PAR scenario sended succesfull!"
         VCheckBox7.Checked = False
