@@ -142,7 +142,6 @@ Partial Public Class Form1
     Private Sub Button60_Click(sender As System.Object, e As System.EventArgs) Handles Button60.Click
 
         Dim max As Integer = 0
-        Dim v390 As Integer = 0
         ' Each point of the planned spectrum is a weighted sum of the channel values, rounded by
         ' CInt. NumericUpDown4 feeds nearly every wavelength.
         Dim v400 As Integer = CInt(NumericUpDown10.Value / 80)
@@ -176,7 +175,6 @@ Partial Public Class Form1
         Dim v630 As Integer = CInt(NumericUpDown10.Value * 0 + NumericUpDown11.Value / 100 + NumericUpDown13.Value / 2 + NumericUpDown4.Value / 4)
         Dim v640 As Integer = CInt(NumericUpDown10.Value * 0 + NumericUpDown11.Value / 40 + NumericUpDown4.Value / 6)
         Dim v650 As Integer = CInt(NumericUpDown10.Value * 0 + NumericUpDown11.Value / 100 + NumericUpDown4.Value / 15)
-        Dim v660 As Integer = 0
         ' max starts at 0 and only drives the y-axis height below.
         If max < v400 Then max = v400
         If max < v410 Then max = v410

@@ -319,14 +319,12 @@ opk:
     Public Sub convert_time_int(ByVal czas As String)
         On Error GoTo opnk
         Dim dmhours As Integer
-        Dim dm2 As Integer
         Dim dmminutes As Integer
         ' This takes the first and last two characters, so "07:30" gives 450. The separator is
         ' never checked.
         dmhours = Val(Microsoft.VisualBasic.Left(czas, 2))
         dmminutes = Val(Microsoft.VisualBasic.Right(czas, 2))
-        dm2 = (60 * dmhours) + dmminutes
-        int_time = dm2
+        int_time = (60 * dmhours) + dmminutes
 
         Exit Sub
 opnk:

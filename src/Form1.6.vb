@@ -103,7 +103,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub VTabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim start As Integer = 0
-        Dim n10g, n20g, n30g, n40g, n50g, n60g, n70g, n80g, n90g, n91g, n92g, n93g, n94g, n95g, n96g, n97g, n98g, n99g, n100g, n101g, n102g, n103g, n104g, n105g, n106g, n107g, n108g, n109g, nmax, nstart As Integer
+        Dim n10g, n20g, n30g, n40g, n50g, n60g, n70g, n80g, n90g, n91g, n92g, n93g, n94g, n95g, n96g, n97g, n98g, n99g, n100g, n101g, n102g, n103g, n104g, n105g, n106g, n107g, nmax As Integer
         start = 0
         ' Each sum is worked out as a Double and then rounded to the nearest whole number, with
         ' halves going to the even neighbour. For example, VTrackBar5 = 100 gives 100 / 80 = 1.25,
@@ -546,7 +546,7 @@ Err_Handler:
     ''' </summary>
     Private Sub VTrackBar6_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VTrackBar6.ValueChanged
         Dim start As Integer = 0
-        Dim n10g, n20g, n30g, n40g, n50g, n60g, n70g, n80g, n90g, n91g, n92g, n93g, n94g, n95g, n96g, n97g, n98g, n99g, n100g, n101g, n102g, n103g, n104g, n105g, n106g, n107g, n108g, n109g, nmax, nstart As Integer
+        Dim n10g, n20g, n30g, n40g, n50g, n60g, n70g, n80g, n90g, n91g, n92g, n93g, n94g, n95g, n96g, n97g, n98g, n99g, n100g, n101g, n102g, n103g, n104g, n105g, n106g, n107g, nmax As Integer
         start = 0
         Label1.Text = VTrackBar6.Value
         Label1.Update()

@@ -32,7 +32,6 @@ Partial Public Class Form1
         Label23.Text = VTrackBar5.Value
         Label23.Update()
 
-        Dim uv As Integer = 0
 
         Dim amax As Integer = 0
 
@@ -208,7 +207,6 @@ Partial Public Class Form1
         Label37.Text = VTrackBar10.Value
         Label37.Update()
 
-        Dim uv As Integer = 0
 
         Dim amax As Integer = 0
 
@@ -367,7 +365,6 @@ Partial Public Class Form1
         Label38.Text = VTrackBar2.Value
         Label38.Update()
 
-        Dim uv As Integer = 0
 
         Dim amax As Integer = 0
 
