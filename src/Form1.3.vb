@@ -622,8 +622,7 @@ opnk:
         Dim answr As Integer = 0
         answr = MsgBox("Are you sure that you want to erase lamp memory. After this operation your lamp will not work properly and it will work only in service mode.", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirm action")
         Me.Refresh()
-        ' 6 is MsgBoxResult.Yes.
-        If answr = 6 Then
+        If answr = MsgBoxResult.Yes Then
             answr = 0
             RTB1.Text = RTB1.Text & "Memory erasing, please wait..." & vbCr
             RTB1.Refresh()
