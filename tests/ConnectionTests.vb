@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports System.Runtime.InteropServices
 
-' Connection and menu jobs against the lamp stand-in.
+' Connection and menu actions against the lamp stand-in.
 Public Class ConnectionTests
 
     ' Lets the form run (timers, dialogs) until the condition holds or ms have passed.

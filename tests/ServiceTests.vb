@@ -1,4 +1,4 @@
-' The service tab's jobs against the lamp stand-in.
+' The service tab's actions against the lamp stand-in.
 Public Class ServiceTests
 
     ' All words of the stand-in's state file.

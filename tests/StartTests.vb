@@ -1,6 +1,6 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-' The start job: the main form as the program creates and loads it.
+' Start: the main form as the program creates and loads it.
 Public Class StartTests
 
     <Fact>

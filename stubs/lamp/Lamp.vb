@@ -1,7 +1,7 @@
 ' Lamp.vb - a stand-in for the lamp (the LED aquarium lamp, a device), written for this project's
 ' tests. It is not the lamp's firmware and copies nothing from it: it plays the lamp's side of the
-' serial line as DrasaRex's own code speaks it (see shared/NOTES.md), on one end of a pty
-' pair, keeping the lamp's state itself.
+' serial line as DrasaRex's own code speaks it, on one end of a pty pair, keeping the lamp's
+' state itself.
 '
 '   mono lamp.exe PORT [options]        PORT: the pty (or socat link) the stand-in listens on
 '

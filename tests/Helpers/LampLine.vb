@@ -63,7 +63,7 @@ Public Class LampLine
         Return form
     End Function
 
-    ' The main form, connected with the Connect button, showing the tab page a job sits on.
+    ' The main form, connected with the Connect button, showing the given tab page.
     Public Function Connect(Optional ByVal page As String = Nothing) As DrasaRex.Form1
         Dim form As DrasaRex.Form1 = OpenForm()
         form.Button2.PerformClick()
