@@ -8,47 +8,46 @@ Partial Public Class Form1
     ''' write per value, advancing the progress bar as it goes.
     ''' </summary>
     Private Sub Button27_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim intlocation As Integer
-        Dim hexlocation As Integer
-        Dim MyStringResult As Integer
+        Dim address As Integer
+        Dim m As Integer
+        Dim j As Integer
         Dim code As String
-        Dim StripFromLeft As String = RichTextBox1.Text
 
         Dim Words() As String
 
-        Words = Split(StripFromLeft, ",")
+        Words = Split(RichTextBox1.Text, ",")
 
         Dim i As Integer = 0
-        MyStringResult = -1
+        j = -1
         ' Moves the non-empty entries to the front of the same array. This is safe because the
         ' write index never passes the read index. Only entries that are exactly empty are
         ' dropped, so " 5" keeps its space.
         For i = 0 To Words.Length - 1
             If Not Words(i) = "" Then
-                MyStringResult += 1
-                Words(MyStringResult) = Words(i)
+                j += 1
+                Words(j) = Words(i)
             End If
         Next
 
         ' If every entry was empty, this resizes to bound -1, which leaves a zero-length array.
-        ReDim Preserve Words(MyStringResult)
-        intlocation = 0
+        ReDim Preserve Words(j)
+        address = 0
         VProgressBar1.Maximum = Words.Length - 1
         VProgressBar1.Minimum = 0
-        For hexlocation = 0 To Words.Length - 1
-            VProgressBar1.Value = hexlocation
+        For m = 0 To Words.Length - 1
+            VProgressBar1.Value = m
             VProgressBar1.Update()
-            code = Words(hexlocation)
+            code = Words(m)
             ' Each value takes two address steps from a base of 32. For example, the third entry
             ' (index 2) goes to 2 * 2 + 32 = 36.
-            intlocation = hexlocation * 2
+            address = m * 2
 
-            intlocation = intlocation + 32 'offset
+            address = address + 32 'offset
 
             ' Write frame: "#2", address and value, each ended by a carriage return. The 200 ms
             ' pause spaces out consecutive writes.
-            write("#2" & Chr(13) & intlocation & Chr(13) & code & Chr(13))
-            RTB1.Text = "Address" & intlocation & "value" & code
+            write("#2" & Chr(13) & address & Chr(13) & code & Chr(13))
+            RTB1.Text = "Address" & address & "value" & code
             pause(200)
         Next
 
