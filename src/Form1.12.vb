@@ -33,24 +33,24 @@ Partial Public Class Form1
             Chart5.ChartAreas("ChartArea1").AxisX.MinorGrid.Interval = 60
             Chart5.ChartAreas("ChartArea1").AxisX.MajorGrid.Interval = 1440
 
-            Dim I, da As Byte
+            Dim I, stop_zczytywania As Byte
             Dim Blue1nowX, Blue2nowX, Blue3nowX, GreennowX, OrangenowX, UVnowX, WhitenowX, RednowX As Integer
             Dim st As String
             Dim flag, T1, T2 As Integer
 
-            da = 0
+            stop_zczytywania = 0
             I = 0
             Do Until I > 39
                 st = ListBox3.Items(I)
                 DateTimePicker14.Text = Mid$(st, 6, 5)
                 T1 = 60 * DateTimePicker14.Value.Hour + DateTimePicker14.Value.Minute
                 If T1 = 0 Then
-                    da = 40
+                    stop_zczytywania = 40
                 End If
                 DateTimePicker15.Text = Mid$(st, 14, 5)
                 T2 = 60 * DateTimePicker15.Value.Hour + DateTimePicker15.Value.Minute
 
-                If I > 0 And da < 40 And T2 > 0 Then
+                If I > 0 And stop_zczytywania < 40 And T2 > 0 Then
 
                     If CheckBox19.Checked = True Then
                         NumericUpDown14.Value = Val(Mid$(st, 22, 3))
@@ -103,7 +103,7 @@ Partial Public Class Form1
                     flag = T2
                 End If
                 If T2 = 1439 Then
-                    da = 40
+                    stop_zczytywania = 40
                 End If
 
 
@@ -136,24 +136,24 @@ Partial Public Class Form1
             Chart5.ChartAreas("ChartArea1").AxisX.MinorGrid.Interval = 60
             Chart5.ChartAreas("ChartArea1").AxisX.MajorGrid.Interval = 1440
 
-            Dim I, da As Byte
+            Dim I, stop_zczytywania As Byte
             Dim Blue1nowX, Blue2nowX, Blue3nowX, GreennowX, OrangenowX, UVnowX, WhitenowX, RednowX As Integer
             Dim st As String
             Dim flag, T1, T2 As Integer
 
-            da = 0
+            stop_zczytywania = 0
             I = 0
             Do Until I > 39
                 st = ListBox3.Items(I)
                 DateTimePicker14.Text = Mid$(st, 6, 5)
                 T1 = 60 * DateTimePicker14.Value.Hour + DateTimePicker14.Value.Minute
                 If T1 = 0 Then
-                    da = 40
+                    stop_zczytywania = 40
                 End If
                 DateTimePicker15.Text = Mid$(st, 14, 5)
                 T2 = 60 * DateTimePicker15.Value.Hour + DateTimePicker15.Value.Minute
 
-                If I > 0 And da < 40 And T2 > 0 Then
+                If I > 0 And stop_zczytywania < 40 And T2 > 0 Then
 
                     If CheckBox19.Checked = True Then
                         NumericUpDown14.Value = Val(Mid$(st, 22, 3))
@@ -206,7 +206,7 @@ Partial Public Class Form1
                     flag = T2
                 End If
                 If T2 = 1439 Then
-                    da = 40
+                    stop_zczytywania = 40
                 End If
 
 
@@ -239,24 +239,24 @@ Partial Public Class Form1
             Chart5.ChartAreas("ChartArea1").AxisX.MinorGrid.Interval = 60
             Chart5.ChartAreas("ChartArea1").AxisX.MajorGrid.Interval = 1440
 
-            Dim I, da As Byte
+            Dim I, stop_zczytywania As Byte
             Dim Blue1nowX, Blue2nowX, Blue3nowX, GreennowX, OrangenowX, UVnowX, WhitenowX, RednowX As Integer
             Dim st As String
             Dim flag, T1, T2 As Integer
 
-            da = 0
+            stop_zczytywania = 0
             I = 0
             Do Until I > 39
                 st = ListBox3.Items(I)
                 DateTimePicker14.Text = Mid$(st, 6, 5)
                 T1 = 60 * DateTimePicker14.Value.Hour + DateTimePicker14.Value.Minute
                 If T1 = 0 Then
-                    da = 40
+                    stop_zczytywania = 40
                 End If
                 DateTimePicker15.Text = Mid$(st, 14, 5)
                 T2 = 60 * DateTimePicker15.Value.Hour + DateTimePicker15.Value.Minute
 
-                If I > 0 And da < 40 And T2 > 0 Then
+                If I > 0 And stop_zczytywania < 40 And T2 > 0 Then
 
                     If CheckBox19.Checked = True Then
                         NumericUpDown14.Value = Val(Mid$(st, 22, 3))
@@ -309,7 +309,7 @@ Partial Public Class Form1
                     flag = T2
                 End If
                 If T2 = 1439 Then
-                    da = 40
+                    stop_zczytywania = 40
                 End If
 
 
@@ -342,24 +342,24 @@ Partial Public Class Form1
             Chart5.ChartAreas("ChartArea1").AxisX.MinorGrid.Interval = 60
             Chart5.ChartAreas("ChartArea1").AxisX.MajorGrid.Interval = 1440
 
-            Dim I, da As Byte
+            Dim I, stop_zczytywania As Byte
             Dim Blue1nowX, Blue2nowX, Blue3nowX, GreennowX, OrangenowX, UVnowX, WhitenowX, RednowX As Integer
             Dim st As String
             Dim flag, T1, T2 As Integer
 
-            da = 0
+            stop_zczytywania = 0
             I = 0
             Do Until I > 39
                 st = ListBox3.Items(I)
                 DateTimePicker14.Text = Mid$(st, 6, 5)
                 T1 = 60 * DateTimePicker14.Value.Hour + DateTimePicker14.Value.Minute
                 If T1 = 0 Then
-                    da = 40
+                    stop_zczytywania = 40
                 End If
                 DateTimePicker15.Text = Mid$(st, 14, 5)
                 T2 = 60 * DateTimePicker15.Value.Hour + DateTimePicker15.Value.Minute
 
-                If I > 0 And da < 40 And T2 > 0 Then
+                If I > 0 And stop_zczytywania < 40 And T2 > 0 Then
 
                     If CheckBox19.Checked = True Then
                         NumericUpDown14.Value = Val(Mid$(st, 22, 3))
@@ -412,7 +412,7 @@ Partial Public Class Form1
                     flag = T2
                 End If
                 If T2 = 1439 Then
-                    da = 40
+                    stop_zczytywania = 40
                 End If
 
 
@@ -445,24 +445,24 @@ Partial Public Class Form1
             Chart5.ChartAreas("ChartArea1").AxisX.MinorGrid.Interval = 60
             Chart5.ChartAreas("ChartArea1").AxisX.MajorGrid.Interval = 1440
 
-            Dim I, da As Byte
+            Dim I, stop_zczytywania As Byte
             Dim Blue1nowX, Blue2nowX, Blue3nowX, GreennowX, OrangenowX, UVnowX, WhitenowX, RednowX As Integer
             Dim st As String
             Dim flag, T1, T2 As Integer
 
-            da = 0
+            stop_zczytywania = 0
             I = 0
             Do Until I > 39
                 st = ListBox3.Items(I)
                 DateTimePicker14.Text = Mid$(st, 6, 5)
                 T1 = 60 * DateTimePicker14.Value.Hour + DateTimePicker14.Value.Minute
                 If T1 = 0 Then
-                    da = 40
+                    stop_zczytywania = 40
                 End If
                 DateTimePicker15.Text = Mid$(st, 14, 5)
                 T2 = 60 * DateTimePicker15.Value.Hour + DateTimePicker15.Value.Minute
 
-                If I > 0 And da < 40 And T2 > 0 Then
+                If I > 0 And stop_zczytywania < 40 And T2 > 0 Then
 
                     If CheckBox19.Checked = True Then
                         NumericUpDown14.Value = Val(Mid$(st, 22, 3))
@@ -515,7 +515,7 @@ Partial Public Class Form1
                     flag = T2
                 End If
                 If T2 = 1439 Then
-                    da = 40
+                    stop_zczytywania = 40
                 End If
 
 
