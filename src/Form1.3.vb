@@ -137,7 +137,6 @@ scros:
         RTB1.Refresh()
         pause(5)
         statustx()
-        statustx()
         write("#1" & vbCr & 18 & vbCr)
         dmppower = Val(rx)
         ' "/" gives a Double, which is rounded to nearest even on assignment: 90 becomes 2, and

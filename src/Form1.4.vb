@@ -25,7 +25,6 @@ Partial Public Class Form1
         Dim strdown As String
         Dim sel_line, Temp_min As Integer
         Dim sttdown As String
-        Dim sttup As String
         ' Setting lc to 1 makes ListBox1_SelectedIndexChanged return early while rows are replaced
         ' below. It goes back to 0 before read_item reloads the controls.
         lc = 1
@@ -53,8 +52,7 @@ Partial Public Class Form1
             ' The next row's start is set one minute after this row's end. For example, an end of
             ' 07:30 is 450 minutes, so the next row starts at 451, which is 07:31.
             Temp_min = ((60 * DateTimePicker7.Value.Hour) + DateTimePicker7.Value.Minute)
-            sttup = Temp_min + 1
-            convert_int_time(sttup)
+            convert_int_time(Temp_min + 1)
             s2 = str_time
             ' An end of 23:59 gives 1440 minutes, which wraps to 00:00.
             If s2 = "24:00" Then

@@ -52,9 +52,8 @@ Partial Public Class Form1
         Label53.Update()
         Label55.Text = (days1)
         Label55.Update()
-        Dim t As String = (days1)
 
-        Select Case t
+        Select Case days1
             Case 1
                 PictureBox2.Image = My.Resources._1
             Case 2
@@ -241,7 +240,7 @@ Partial Public Class Form1
         Dim c As String = (rx)
         statusrx()
         ' Val gives 0 for an empty or non-numeric reply, which maps to 31 Dec 1999.
-        Dim days As Integer = CInt(Val(a))
+        Dim days As Integer = Val(a)
         Dim date1 As Date = New DateTime(2000, 1, 1).AddDays(days - 1)
         DateTimePicker5.Value = date1
         write("#1" & Chr(13) & "16" & Chr(13))
@@ -350,7 +349,7 @@ Partial Public Class Form1
         Dim val1 As Integer = CInt(Val(rx))
         ' NumericUpDown throws if the value is outside its Minimum and Maximum. A non-numeric
         ' reply becomes 0 through Val.
-        NumericUpDown3.Value = CDec(val1)
+        NumericUpDown3.Value = val1
         statusrx()
         NumericUpDown3.Update()
     End Sub
